@@ -7,7 +7,7 @@ Public Class frmUnits
 
 
     Private Sub frmUnits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If GlobalModule.Torderex_Message = 1 Then
+        If GlobalModule.Nedu_Message = 1 Then
             MessageBox.Show("Sub : frmUnits_Load", "Torderex_Message")
         End If
 
@@ -60,7 +60,7 @@ Public Class frmUnits
         '    this sub must called when the program start
         '    also must be called when one of the units is changed
 
-        If GlobalModule.Torderex_Message = 1 Then
+        If GlobalModule.Nedu_Message = 1 Then
             MessageBox.Show("Sub : InitiatUnits", "Torderex_Message")
         End If
 

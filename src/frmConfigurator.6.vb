@@ -643,7 +643,7 @@ Partial Public Class frmConfigurator
 
         ' Runs only when the export reached the end, not when it was stopped at the port check or
         ' the sensor prompt.
-        UserDataInsert("S98")
+        frmValveActuatorSizing.Instance.UserDataInsert("S98")
 
 
     End Sub

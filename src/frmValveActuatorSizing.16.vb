@@ -197,7 +197,7 @@ Partial Public Class frmValveActuatorSizing
     End Sub
 
     ' 2110-1, User Data changes
-    Private Sub UserDataInsert(ByVal seriesType As String)
+    Friend Sub UserDataInsert(ByVal seriesType As String)
 
         ' UserDataInsert saves the current sizing as one UserData row, then links a UserDataPart
         ' row, sets the configurator record id, refreshes the user data list and refills the

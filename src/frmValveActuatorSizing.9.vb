@@ -247,7 +247,7 @@ Partial Public Class frmValveActuatorSizing
                         ' End and break-out torque are one eighth of break-in plus running torque.
                         ' For example, OT 400 and RT 240 give (400 + 240) / 8 = 80, rounded to a
                         ' whole number.
-                        Me.txtEnd.Text = Format(((Val(ComaToString(txtBreakIn.Text)) + (Val(ComaToString(txtRun1.Text)))) / 8), "#.")
+                        Me.txtEnd.Text = Strings.Format(((Val(ComaToString(txtBreakIn.Text)) + (Val(ComaToString(txtRun1.Text)))) / 8), "#.")
                         Me.txtBreakOut.Text = Me.txtEnd.Text
 
 

@@ -1,0 +1,82 @@
+-- UserData.mdb: schema and seed rows of the saved-sizings database (SQLite).
+-- The Jet stand-in (stubs/OleDb.vb) runs this whole script when Database/UserData.mdb is missing.
+
+-- One row per saved sizing (frmValveActuatorSizing.16.vb:212 inserts the 42 text columns as quoted
+-- strings, '' included). The newest row is max(ActSizeID) (16.vb:385). createdDate is never written:
+-- it defaults to now and frmUserData.vb:36 orders by it (read back as a DateTime).
+CREATE TABLE UserData (
+    ActSizeID            INTEGER PRIMARY KEY AUTOINCREMENT,
+    createdDate          DATETIME DEFAULT CURRENT_TIMESTAMP,
+    UserDefine           TEXT COLLATE NOCASE,
+    ValveType            TEXT COLLATE NOCASE,
+    ProductBrand         TEXT COLLATE NOCASE,
+    ValveSeries          TEXT COLLATE NOCASE,
+    Filter1              TEXT COLLATE NOCASE,
+    Filter2              TEXT COLLATE NOCASE,
+    ValveSize            TEXT COLLATE NOCASE,
+    DifferentialPressure TEXT COLLATE NOCASE,
+    UnitMeasurement      TEXT COLLATE NOCASE,
+    VMC                  TEXT COLLATE NOCASE,
+    ReqSF                TEXT COLLATE NOCASE,
+    SteamMaterial        TEXT COLLATE NOCASE,
+    MAST                 TEXT COLLATE NOCASE,
+    SupplyPressure       TEXT COLLATE NOCASE,
+    ActuatorType         TEXT COLLATE NOCASE,
+    FailSafeCondition    TEXT COLLATE NOCASE,
+    SymmetricYoke        TEXT COLLATE NOCASE,
+    ActuatorModel        TEXT COLLATE NOCASE,
+    SeriesType           TEXT COLLATE NOCASE,
+    MOP                  TEXT COLLATE NOCASE,
+    ActuatorSize         TEXT COLLATE NOCASE,
+    NoSpring             TEXT COLLATE NOCASE,
+    ActOrientation       TEXT COLLATE NOCASE,
+    ManualOverride       TEXT COLLATE NOCASE,
+    BreaktoOpen          TEXT COLLATE NOCASE,
+    Running              TEXT COLLATE NOCASE,
+    EndtoOpen            TEXT COLLATE NOCASE,
+    BreaktoClose         TEXT COLLATE NOCASE,
+    RuntoClose           TEXT COLLATE NOCASE,
+    EndtoClose           TEXT COLLATE NOCASE,
+    PneumaticStart       TEXT COLLATE NOCASE,
+    ActSF1               TEXT COLLATE NOCASE,
+    PneumaticMin         TEXT COLLATE NOCASE,
+    ActSF2               TEXT COLLATE NOCASE,
+    PneumaticEnd         TEXT COLLATE NOCASE,
+    ActSF3               TEXT COLLATE NOCASE,
+    SpringStart          TEXT COLLATE NOCASE,
+    ActSF4               TEXT COLLATE NOCASE,
+    SpringMin            TEXT COLLATE NOCASE,
+    ActSF5               TEXT COLLATE NOCASE,
+    SpringEnd            TEXT COLLATE NOCASE,
+    ActSF6               TEXT COLLATE NOCASE
+);
+
+-- The S98 part of a saved sizing: one row per UserDataID (= UserData.ActSizeID, compared unquoted;
+-- update-or-insert in frmConfigurator.3.vb:435-508 and frmValveActuatorSizing.16.vb:420-448).
+-- frmUserData.vb:26 joins it to UserData leaving UserData's columns unqualified, so no column
+-- name here may repeat one of UserData's.
+CREATE TABLE UserDataPart (
+    UserDataID     INTEGER PRIMARY KEY,
+    ActSize        TEXT COLLATE NOCASE,
+    BoreSize       TEXT COLLATE NOCASE,
+    CylSize        TEXT COLLATE NOCASE,
+    SpringSize     TEXT COLLATE NOCASE,
+    BaseCode       TEXT COLLATE NOCASE,
+    [Action]       TEXT COLLATE NOCASE,
+    MountingYoke   TEXT COLLATE NOCASE,
+    Ports          TEXT COLLATE NOCASE,
+    StandardOption TEXT COLLATE NOCASE,
+    DesignCode     TEXT COLLATE NOCASE,
+    Material       TEXT COLLATE NOCASE,
+    TempTrim       TEXT COLLATE NOCASE,
+    Coating        TEXT COLLATE NOCASE,
+    Orientation    TEXT COLLATE NOCASE,
+    StemDiameter   TEXT COLLATE NOCASE,
+    MountingFlange TEXT COLLATE NOCASE,
+    MountingKit    TEXT COLLATE NOCASE,
+    Part           TEXT COLLATE NOCASE
+);
+
+
+
+-- == seed ==

@@ -1,0 +1,473 @@
+-- valves.mdb: schema and seed rows of the valve/actuator catalogue database (SQLite).
+-- The Jet stand-in (stubs/OleDb.vb) runs this whole script when Database/valves.mdb is missing.
+
+-- Conventions: every text column is TEXT COLLATE NOCASE (Jet compares text case-insensitively).
+-- Numbers: INTEGER, or DOUBLE (Mono.Data.Sqlite reads a REAL column as Single). Blank = NULL, never '' (read fails).
+-- Seed rows: INSERT with an explicit column list.
+
+-- ===================================================================== units / login
+
+-- One row; FrmUnits.vb:71 reads it with select * by name, FrmUnits.vb:136 updates it without WHERE.
+CREATE TABLE sizingunits (
+    pselection   TEXT COLLATE NOCASE,
+    pressureunit TEXT COLLATE NOCASE,
+    volumeunit   TEXT COLLATE NOCASE,
+    torqueunit   TEXT COLLATE NOCASE,
+    tempunit     TEXT COLLATE NOCASE,
+    distanceunit TEXT COLLATE NOCASE,
+    weightunit   TEXT COLLATE NOCASE,
+    sizeunit     TEXT COLLATE NOCASE
+);
+
+-- frmMDIAutoSize.vb:68, frmLogin.vb:166,178. Dates are written and compared as short-date text, so TEXT.
+CREATE TABLE UserPassword (
+    TransID   INTEGER PRIMARY KEY AUTOINCREMENT,
+    MonthName TEXT COLLATE NOCASE,
+    Years     TEXT COLLATE NOCASE,
+    StartDate TEXT COLLATE NOCASE,
+    EndDate   TEXT COLLATE NOCASE,
+    Passwords TEXT COLLATE NOCASE
+);
+
+-- ===================================================================== valve catalogue (sizing screen)
+
+CREATE TABLE ProductBrands (
+    pbid         INTEGER PRIMARY KEY,
+    ProductBrand TEXT COLLATE NOCASE,
+    ProductType  TEXT COLLATE NOCASE,
+    displayFlag  TEXT COLLATE NOCASE
+);
+
+-- VType must not be NULL (frmValveActuatorSizing.13.vb:207,218,232 assign it to a String).
+CREATE TABLE ValveTableNames (
+    tid          INTEGER PRIMARY KEY,
+    brand        TEXT COLLATE NOCASE,
+    model        TEXT COLLATE NOCASE,
+    Filter1Desc  TEXT COLLATE NOCASE,
+    Filter1      TEXT COLLATE NOCASE DEFAULT '',
+    Filter2Desc  TEXT COLLATE NOCASE,
+    Filter2      TEXT COLLATE NOCASE DEFAULT '',
+    visibleflage TEXT COLLATE NOCASE,
+    SortOrder    INTEGER,
+    VType        TEXT COLLATE NOCASE NOT NULL DEFAULT ''
+);
+
+-- tid -> ValveTableNames.tid. Sizes are text ('4', '100'). [Pressure Columns] is a psi list ('150,285,740'),
+-- or 'wo'/'MAX'; each listed N needs a numeric column [N psig].
+CREATE TABLE ValveTorques (
+    tid                INTEGER,
+    size_inch          TEXT COLLATE NOCASE,
+    size_mm            TEXT COLLATE NOCASE,
+    isVisible          TEXT COLLATE NOCASE,
+    SortOrder          INTEGER,
+    vtype              TEXT COLLATE NOCASE,
+    [Pressure Columns] TEXT COLLATE NOCASE,
+    Torque_Type        TEXT COLLATE NOCASE,
+    Unit               TEXT COLLATE NOCASE,
+    [0 psig] DOUBLE,
+    [25 psig] DOUBLE,
+    [50 psig] DOUBLE,
+    [75 psig] DOUBLE,
+    [100 psig] DOUBLE,
+    [125 psig] DOUBLE,
+    [150 psig] DOUBLE,
+    [175 psig] DOUBLE,
+    [200 psig] DOUBLE,
+    [230 psig] DOUBLE,
+    [250 psig] DOUBLE,
+    [275 psig] DOUBLE,
+    [285 psig] DOUBLE,
+    [300 psig] DOUBLE,
+    [350 psig] DOUBLE,
+    [400 psig] DOUBLE,
+    [450 psig] DOUBLE,
+    [500 psig] DOUBLE,
+    [600 psig] DOUBLE,
+    [700 psig] DOUBLE,
+    [720 psig] DOUBLE,
+    [740 psig] DOUBLE,
+    [800 psig] DOUBLE,
+    [900 psig] DOUBLE,
+    [1000 psig] DOUBLE,
+    [1200 psig] DOUBLE,
+    [1440 psig] DOUBLE,
+    [1480 psig] DOUBLE,
+    [1500 psig] DOUBLE,
+    [2000 psig] DOUBLE,
+    [2160 psig] DOUBLE,
+    [2220 psig] DOUBLE,
+    [2500 psig] DOUBLE,
+    [3000 psig] DOUBLE,
+    [3600 psig] DOUBLE,
+    [3705 psig] DOUBLE,
+    [4000 psig] DOUBLE,
+    [5000 psig] DOUBLE,
+    [6000 psig] DOUBLE,
+    [6170 psig] DOUBLE
+);
+
+-- Column order mirrors the SELECT of frmValveActuatorSizing.8.vb:249 / .9.vb:342, which reads
+-- by position (StemDia = 19, Stem_AF_KEY..ValveMtgFlg = 20..23); size_mm and SortOrder come last.
+CREATE TABLE ValveMASTdata (
+    Model       TEXT COLLATE NOCASE,
+    size_inch   TEXT COLLATE NOCASE,
+    MAST1       TEXT COLLATE NOCASE,
+    StemMat1    TEXT COLLATE NOCASE,
+    MAST2       TEXT COLLATE NOCASE,
+    StemMat2    TEXT COLLATE NOCASE,
+    MAST3       TEXT COLLATE NOCASE,
+    StemMat3    TEXT COLLATE NOCASE,
+    MAST4       TEXT COLLATE NOCASE,
+    StemMat4    TEXT COLLATE NOCASE,
+    MAST5       TEXT COLLATE NOCASE,
+    StemMat5    TEXT COLLATE NOCASE,
+    MAST6       TEXT COLLATE NOCASE,
+    StemMat6    TEXT COLLATE NOCASE,
+    MAST7       TEXT COLLATE NOCASE,
+    StemMat7    TEXT COLLATE NOCASE,
+    MAST8       TEXT COLLATE NOCASE,
+    StemMat8    TEXT COLLATE NOCASE,
+    TrqUnit     TEXT COLLATE NOCASE,
+    StemDia     TEXT COLLATE NOCASE,
+    Stem_AF_KEY TEXT COLLATE NOCASE,
+    Stem_Proj   TEXT COLLATE NOCASE,
+    StemType    TEXT COLLATE NOCASE,
+    ValveMtgFlg TEXT COLLATE NOCASE,
+    StemDia_MM  TEXT COLLATE NOCASE,
+    size_mm     TEXT COLLATE NOCASE,
+    SortOrder   INTEGER
+);
+
+-- Factors are read as Rows(0)(0..4) of BREAK_CLOSE,RUN,END_OPEN,BREAK_OPEN,SEATING and tested
+-- with ToString <> "0" (frmValveActuatorSizing.12.vb:68-211): store a zero factor as 0.
+CREATE TABLE TorqueFactors (
+    APPTYPE     TEXT COLLATE NOCASE,
+    VTYPE       TEXT COLLATE NOCASE,
+    BREAK_CLOSE DOUBLE,
+    RUN         DOUBLE,
+    END_OPEN    DOUBLE,
+    BREAK_OPEN  DOUBLE,
+    SEATING     DOUBLE,
+    DisplayFlag TEXT COLLATE NOCASE
+);
+
+-- Result is discarded (frmValveActuatorSizing.10.vb:78,80); the table only has to exist.
+CREATE TABLE ActuatorModels (
+    amid          INTEGER PRIMARY KEY,
+    ActuatorModel TEXT COLLATE NOCASE
+);
+
+CREATE TABLE tb_customers (
+    cid          INTEGER PRIMARY KEY,
+    CustomerName TEXT COLLATE NOCASE
+);
+
+CREATE TABLE tb_projects (
+    cid         INTEGER,
+    projectname TEXT COLLATE NOCASE
+);
+
+-- User-defined valve torques: frmValveActuatorSizing.7.vb:379, .12.vb:501,506, .13.vb:66,492; frmUserDefined.vb:67.
+CREATE TABLE tb_valvetorque (
+    vtid            INTEGER PRIMARY KEY AUTOINCREMENT,
+    manufacturer    TEXT COLLATE NOCASE,
+    valvemodel      TEXT COLLATE NOCASE,
+    seatmaterial    TEXT COLLATE NOCASE,
+    PackingMaterial TEXT COLLATE NOCASE,
+    BodyMaterial    TEXT COLLATE NOCASE,
+    TrimMaterial    TEXT COLLATE NOCASE,
+    BPDMaterial     TEXT COLLATE NOCASE,
+    StemMaterial    TEXT COLLATE NOCASE,
+    valvesize       TEXT COLLATE NOCASE,
+    linepressure    DOUBLE,
+    breaktoopen     DOUBLE,
+    mast            DOUBLE,
+    valvetype       TEXT COLLATE NOCASE,
+    Isfactor        TEXT COLLATE NOCASE,
+    Modulating      TEXT COLLATE NOCASE,
+    displayFlag     TEXT COLLATE NOCASE,
+    isVisible       TEXT COLLATE NOCASE
+);
+
+CREATE TABLE tb_ValveSize (
+    size_inch TEXT COLLATE NOCASE,
+    size_mm   TEXT COLLATE NOCASE,
+    isVisible TEXT COLLATE NOCASE
+);
+
+CREATE TABLE VMCAssignData (
+    VMC             TEXT COLLATE NOCASE,
+    Val_Size_inch   TEXT COLLATE NOCASE,
+    Val_Size_mm     TEXT COLLATE NOCASE,
+    Val_Series      TEXT COLLATE NOCASE,
+    Top_Plate_ISO   TEXT COLLATE NOCASE,
+    Stem_Across     TEXT COLLATE NOCASE,
+    Stem_Diameter   TEXT COLLATE NOCASE,
+    Height_Above_PL TEXT COLLATE NOCASE,
+    Key_Size        TEXT COLLATE NOCASE,
+    Description1    TEXT COLLATE NOCASE
+);
+
+-- ElsaTo brand factors (frmElsaToFactors.vb:34-97,177).
+CREATE TABLE elsatofactors (
+    media          TEXT COLLATE NOCASE,
+    factor         DOUBLE,
+    factor_type    TEXT COLLATE NOCASE,
+    SortOrder      INTEGER,
+    ValveSize_inch TEXT COLLATE NOCASE,
+    ValveSize_mm   TEXT COLLATE NOCASE,
+    valvemodel     TEXT COLLATE NOCASE
+);
+
+-- ===================================================================== actuators
+
+-- S92/S93 rack and pinion torques (lb-in). No ORDER BY in frmValveActuatorSizing.5.vb:152-223:
+-- insertion order is selection order. SPR_* are compared unquoted (>= n).
+CREATE TABLE S92_93ActTorque (
+    ActSeries            TEXT COLLATE NOCASE,
+    ActType              TEXT COLLATE NOCASE,
+    ActSize_mm           TEXT COLLATE NOCASE,
+    Num_Springs          TEXT COLLATE NOCASE,
+    Pressure_Columns     TEXT COLLATE NOCASE,
+    Pressure_Columns_bar TEXT COLLATE NOCASE,
+    [40_Start_Psig]      DOUBLE,
+    [40_End_Psig]        DOUBLE,
+    [60_Start_Psig]      DOUBLE,
+    [60_End_Psig]        DOUBLE,
+    [80_Start_Psig]      DOUBLE,
+    [80_End_Psig]        DOUBLE,
+    [100_Start_Psig]     DOUBLE,
+    [100_End_Psig]       DOUBLE,
+    [120_Start_Psig]     DOUBLE,
+    [120_End_Psig]       DOUBLE,
+    SPR_Start_Psig       DOUBLE,
+    SPR_End_Psig         DOUBLE
+);
+
+-- S98 pressure modules. PM is text ('07'; sized with Val(PM), configurator orders by PM as text).
+-- ActModel = 'S981'..'S989' (sizing); T_Nm = first 6 chars of the Torque Module option (configurator).
+-- Piston1Dia is read back as a number and matched as text to the 'Cylinder Size' OptText1 (frmConfigurator.3.vb:256): OptText1 '6', not '6.0'.
+CREATE TABLE ActPrModData (
+    ActModel     TEXT COLLATE NOCASE,
+    T_Nm         TEXT COLLATE NOCASE,
+    PM           TEXT COLLATE NOCASE,
+    ActSize      TEXT COLLATE NOCASE,
+    CylinderSize TEXT COLLATE NOCASE,
+    Piston1Dia   DOUBLE,
+    RodDia       DOUBLE,
+    MomentArm    DOUBLE,
+    PortSize     TEXT COLLATE NOCASE
+);
+
+-- S98 spring modules. LoadFi is compared unquoted (LoadFi > 0).
+CREATE TABLE ActSpringdata (
+    ActModel   TEXT COLLATE NOCASE,
+    ActSize    TEXT COLLATE NOCASE,
+    T_Nm       TEXT COLLATE NOCASE,
+    SpringCan  TEXT COLLATE NOCASE,
+    SpringSize TEXT COLLATE NOCASE,
+    LoadFi     DOUBLE,
+    LoadFc     DOUBLE
+);
+
+-- ===================================================================== S98 configurator and part-number decoder
+
+-- Option is the display text, OptText1 the code. id is a surrogate key (the code never names it).
+CREATE TABLE DropdownOptions (
+    id           INTEGER PRIMARY KEY,
+    ProductCat   TEXT COLLATE NOCASE,
+    OptionFilter TEXT COLLATE NOCASE,
+    Option       TEXT COLLATE NOCASE,
+    OptText1     TEXT COLLATE NOCASE,
+    OptText2     TEXT COLLATE NOCASE,
+    OptText3     TEXT COLLATE NOCASE,
+    OptText4     TEXT COLLATE NOCASE,
+    OptValue1    TEXT COLLATE NOCASE,
+    SortOrder    INTEGER
+);
+
+-- One '1'/'0' column per ActSpringdata.SpringSize value: frmConfigurator.3.vb:56 uses the
+-- selected spring size as a column name ([S3] = '1'). A seed with other spring sizes must add
+-- those columns (ALTER TABLE ActOverRides ADD COLUMN [..] TEXT COLLATE NOCASE).
+CREATE TABLE ActOverRides (
+    ActModel       TEXT COLLATE NOCASE,
+    StandardOption TEXT COLLATE NOCASE,
+    Spring_Type    TEXT COLLATE NOCASE,
+    SpringNone     TEXT COLLATE NOCASE,
+    [S1]           TEXT COLLATE NOCASE,
+    [S2]           TEXT COLLATE NOCASE,
+    [S3]           TEXT COLLATE NOCASE,
+    [S4]           TEXT COLLATE NOCASE,
+    [S5]           TEXT COLLATE NOCASE,
+    [S6]           TEXT COLLATE NOCASE,
+    [S7]           TEXT COLLATE NOCASE,
+    [S8]           TEXT COLLATE NOCASE,
+    [S9]           TEXT COLLATE NOCASE
+);
+
+-- Bore sizes (inch, as text; '' when none) per actuator size code.
+CREATE TABLE ActBoreNew (
+    Act_Size TEXT COLLATE NOCASE PRIMARY KEY,
+    OptText1 TEXT COLLATE NOCASE,
+    OptText2 TEXT COLLATE NOCASE,
+    OptText3 TEXT COLLATE NOCASE,
+    OptText4 TEXT COLLATE NOCASE
+);
+
+-- ActModel is a list of size codes matched with InStr; StemDia is a number as text (val(StemDia)).
+CREATE TABLE YokeBoreDia (
+    ActModel  TEXT COLLATE NOCASE,
+    StemDia   TEXT COLLATE NOCASE,
+    BoreCode  TEXT COLLATE NOCASE,
+    UseInsert TEXT COLLATE NOCASE
+);
+
+CREATE TABLE Stem_Yokebore_Dia (
+    YokeboreDia TEXT COLLATE NOCASE,
+    StemDia     TEXT COLLATE NOCASE,
+    StemDia_MM  TEXT COLLATE NOCASE
+);
+
+CREATE TABLE ActMountingKitNew (
+    Act_MK_Name TEXT COLLATE NOCASE,
+    Act_Size    TEXT COLLATE NOCASE,
+    Act_Bore    TEXT COLLATE NOCASE,
+    Valve_Stem  TEXT COLLATE NOCASE,
+    VMC         TEXT COLLATE NOCASE,
+    Kit_Part    TEXT COLLATE NOCASE
+);
+
+-- Only read by the uncalled GetMountingKit (frmConfigurator.4.vb:463,496,507).
+CREATE TABLE ActMountingBase (
+    ActModel TEXT COLLATE NOCASE,
+    ISObase1 TEXT COLLATE NOCASE,
+    ISObase2 TEXT COLLATE NOCASE
+);
+
+CREATE TABLE DirectMountingKit (
+    [DMK P\N]      TEXT COLLATE NOCASE,
+    [Valve Flange] TEXT COLLATE NOCASE,
+    [Valve stem]   TEXT COLLATE NOCASE,
+    [Actuator]     TEXT COLLATE NOCASE
+);
+
+-- Read with select * by column name (frmConfigurator.7.vb:23). Atcuator [sic].
+CREATE TABLE Seal_Kit_Details (
+    Model                          TEXT COLLATE NOCASE,
+    Atcuator                       TEXT COLLATE NOCASE,
+    [Size]                         TEXT COLLATE NOCASE,
+    Torque_Module_SEAL_KIT         TEXT COLLATE NOCASE,
+    PRESSURE_MODULE_SEAL_KIT       TEXT COLLATE NOCASE,
+    SPRING_MODULE_SEAL_KIT         TEXT COLLATE NOCASE,
+    Torque_Module_REPAIR_KIT       TEXT COLLATE NOCASE,
+    PRESSURE_MODULE_REPAIR_KIT     TEXT COLLATE NOCASE,
+    SPRING_MODULE_REPAIR_KIT       TEXT COLLATE NOCASE,
+    Jack_Screw_Direct_Drive_DA     TEXT COLLATE NOCASE,
+    Jack_Screw_Bevel_Gear_Drive_DA TEXT COLLATE NOCASE,
+    Hydraulic_Override_DA          TEXT COLLATE NOCASE
+);
+
+-- Read with select * by column name (frmConfigurator.7.vb:76,177).
+CREATE TABLE SR_Override_Kit (
+    Model                          TEXT COLLATE NOCASE,
+    Actuator                       TEXT COLLATE NOCASE,
+    Spring                         TEXT COLLATE NOCASE,
+    Jack_Screw_Direct_Drive_SR     TEXT COLLATE NOCASE,
+    Jack_Screw_Bevel_Gear_Drive_SR TEXT COLLATE NOCASE,
+    Hydraulic_Override_SR          TEXT COLLATE NOCASE
+);
+
+-- Part-number decoder lookups (frmDecodepartno.vb:31-170): code -> name.
+CREATE TABLE DActSize         (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DCylinderSize    (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DSpringSize      (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DAction          (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DMountingYoke    (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DPorts           (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DStandardOptions (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DDesignCode      (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DMOC             (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DTempTrim        (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+CREATE TABLE DCoating         (code TEXT COLLATE NOCASE PRIMARY KEY, name TEXT COLLATE NOCASE);
+
+-- ===================================================================== other screens
+
+-- Volume tank (frmVolumeTank.vb:140, select * read by name). Model = size code ('12E2'), Cylinder = 2-digit PM ('08').
+CREATE TABLE Act_Volume_Details (
+    Model    TEXT COLLATE NOCASE,
+    Cylinder TEXT COLLATE NOCASE,
+    RodEnd   DOUBLE,
+    CapEnd   DOUBLE
+);
+
+-- S54 position sensors. Joined with S54MountingKit on (CalrivanPartNo, Type); the join's WHERE leaves
+-- Electricaloutput, SolenoidConnector, Electricalconnection unqualified, so they exist only here.
+CREATE TABLE S54SensorPartNo (
+    CalrivanPartNo           TEXT COLLATE NOCASE,
+    Type                     TEXT COLLATE NOCASE,
+    Electricaloutput         TEXT COLLATE NOCASE,
+    Electricalconnection     TEXT COLLATE NOCASE,
+    SolenoidConnector        TEXT COLLATE NOCASE,
+    OperatingVoltage         TEXT COLLATE NOCASE,
+    SwitchingFunction        TEXT COLLATE NOCASE,
+    GeneralPurposeCerts      TEXT COLLATE NOCASE,
+    HazardousCerts           TEXT COLLATE NOCASE,
+    SILRating                TEXT COLLATE NOCASE,
+    MainCord                 TEXT COLLATE NOCASE,
+    [SolenoidConnector(S60)] TEXT COLLATE NOCASE,
+    [SolenoidConnector(S62)] TEXT COLLATE NOCASE,
+    [SolenoidConnector(S63)] TEXT COLLATE NOCASE,
+    YCon                     TEXT COLLATE NOCASE,
+    [YConPN(S60)]            TEXT COLLATE NOCASE,
+    [YConPN(S62)]            TEXT COLLATE NOCASE,
+    [YConPN(S63)]            TEXT COLLATE NOCASE,
+    PrewireKit               TEXT COLLATE NOCASE
+);
+
+-- Actuatorsize, Sizes, Unit exist only here (unqualified in the join). Sizes: 'All Sizes', 'n' or 'lo-hi'.
+CREATE TABLE S54MountingKit (
+    Actuatorsize   TEXT COLLATE NOCASE,
+    Sizes          TEXT COLLATE NOCASE,
+    Unit           TEXT COLLATE NOCASE,
+    Type           TEXT COLLATE NOCASE,
+    Kit            TEXT COLLATE NOCASE,
+    CalrivanPartNo TEXT COLLATE NOCASE
+);
+
+-- S5X valve status monitors. Min/Max are text ('All Sizes' or a size); the stand-in casts
+-- ltrim(rtrim(Min)) <= n to REAL (frmS5XSensor.vb:588-589).
+CREATE TABLE S5XValveStatusMonitor (
+    CalrivanPartNo TEXT COLLATE NOCASE,
+    ActSeries      TEXT COLLATE NOCASE,
+    Min            TEXT COLLATE NOCASE,
+    Max            TEXT COLLATE NOCASE,
+    Unit           TEXT COLLATE NOCASE,
+    MonSeries      TEXT COLLATE NOCASE,
+    Type           TEXT COLLATE NOCASE
+);
+
+-- ===================================================================== seed
+
+-- Units (one row; FrmUnits.Designer.vb combo texts).
+INSERT INTO sizingunits (pselection, pressureunit, volumeunit, torqueunit, tempunit, distanceunit, weightunit, sizeunit)
+VALUES ('Imperial', 'psig', 'in ^3', 'Lb-in', 'Degrees F', 'inches', 'lbs', 'inch');
+
+
+
+-- == seed: base ==
+
+
+
+-- == seed: sizing valves and S92/93 ==
+
+
+
+-- == seed: S98 and ElsaTo ==
+
+
+
+-- == seed: configurator and decoder ==
+
+
+
+-- == seed: other screens ==

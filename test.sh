@@ -1,0 +1,15 @@
+#!/bin/bash
+# Builds the program and its tests, then runs the tests under Mono on a virtual display.
+# A test that opens a modal box hangs; each run is bounded so it fails instead.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build tests/ActuatorSizing.Tests.vbproj -nologo -v q
+rm -f tests/bin/Debug/Database/*.mdb
+cd tests/bin/Debug
+set +e
+MONO_IOMAP=all timeout ${TEST_TIMEOUT:-900} xvfb-run -a mono xunit.console.exe ActuatorSizing.Tests.dll -noappdomain -parallel none | tee ../../../tests.log
+rc=${PIPESTATUS[0]}
+# xunit's summary as the plain closing line: N passed, N failed
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' ../../../tests.log |
+  while read -r t e f s; do echo "$((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; done
+exit $rc
