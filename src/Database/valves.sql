@@ -455,6 +455,15 @@ VALUES ('Imperial', 'psig', 'in ^3', 'Lb-in', 'Degrees F', 'inches', 'lbs', 'inc
 
 
 -- == seed: base ==
+-- S98 actuator modules shared by the S98 sizing and the configurator: torque module S982 (12E2).
+INSERT INTO ActPrModData (ActModel, T_Nm, PM, ActSize, CylinderSize, Piston1Dia, RodDia, MomentArm, PortSize) VALUES ('S982', '1200Nm', '01', '12E2', '4"', 4, 1, 4, '1/4 NPT');
+INSERT INTO ActPrModData (ActModel, T_Nm, PM, ActSize, CylinderSize, Piston1Dia, RodDia, MomentArm, PortSize) VALUES ('S982', '1200Nm', '02', '12E2', '6"', 6, 1, 4, '1/4 NPT');
+INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadFi, LoadFc) VALUES ('S982', '12E2', '1200Nm', 'SR1', 'S1', 700, 1000);
+
+
+
+
+
 
 
 
@@ -462,11 +471,26 @@ VALUES ('Imperial', 'psig', 'in ^3', 'Lb-in', 'Degrees F', 'inches', 'lbs', 'inc
 
 
 
+
+
+
+
+
 -- == seed: S98 and ElsaTo ==
 
 
 
+
+
+
+
+
 -- == seed: configurator and decoder ==
+
+
+
+
+
 
 
 
