@@ -68,7 +68,7 @@ Partial Public Class frmConfigurator
     ''' Lays out the valve torque rows for "6 Values" or three values. The seating and F rows are
     ''' moved to sit below the shown rows, and the C, D and E rows are shown or hidden to match.
     ''' </summary>
-    Private Sub HideDisplayRows()
+    Private Sub HideDisplayRows() Handles cmbValveDisplay.SelectedIndexChanged, cbDisplayTorque.CheckedChanged
         Dim blVisible As Boolean
         Dim p2 As New Point
         ' Exact text match: any other text, including an empty one, takes the three-value layout.
@@ -331,6 +331,29 @@ Partial Public Class frmConfigurator
         End If
     End Sub
 
+    Private Sub frmConfigurator_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        clsPropertyInstance.UnitType = String.Empty
+        ClearSizingVariables()
+        frmMDIAutoSize.HighLightButton("")
+        formInstance = Nothing
+    End Sub
+
+    Private Sub frmConfigurator_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+        frmMDIAutoSize.HighLightButton("")
+    End Sub
+
+    Private Sub btOrientations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOrientations.Click
+        frmOrientations.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The seal and repair choices read by GetSealKit can be made only while the kit is ticked.
+    ''' </summary>
+    Private Sub cb_Kit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Kit.CheckedChanged
+        rb_SealKit.Enabled = cb_Kit.Checked
+        rb_RepairKit.Enabled = cb_Kit.Checked
+    End Sub
+
 
     ''' <summary>
     ''' Each label is toggled together with its field and unit, so a row never shows a caption
@@ -493,8 +516,8 @@ Partial Public Class frmConfigurator
                 '' Change made on 18/09/2013 
                 sqlQ = "Select SpringSize from ActSpringdata where T_Nm = '" & Strings.Left(seltmod, 6).Replace("'", "''") & "' and LoadFi > 0 Order by SpringCan"
                 ds = FillData(sqlQ, conValve)
-                AddItemToCombo(cmbSmod, ds.Tables(0), "SELECT")
                 LabSmod.Text = "X"
+                AddItemToCombo(cmbSmod, ds.Tables(0), "SELECT")
                 cmbSmod.Enabled = True
             ElseIf (LabAction.Text = "X" Or LabAction.Text = "") Then
                 LabAction.Text = "X"

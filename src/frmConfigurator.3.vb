@@ -367,7 +367,7 @@ Partial Public Class frmConfigurator
         RefreshModelcode()
     End Sub
 
-    Private Sub cmbOvrRd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOvrRd.SelectedIndexChanged
+    Private Sub cmbOvrRd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOvrRd.SelectedIndexChanged, txtOrientation.TextChanged
         Dim SelectedOvrRd As String = cmbOvrRd.SelectedItem
         ' OH holds the raw selected override for code outside this form.
         OH = SelectedOvrRd
@@ -411,6 +411,23 @@ Partial Public Class frmConfigurator
         Dim result As String
         result = GetValue(query, conValve)
         LabCoating.Text = result
+        RefreshModelcode()
+    End Sub
+    Private Sub cmbDesignCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDesignCode.SelectedIndexChanged
+        Dim query As New OleDbCommand("Select OptText1 from DropdownOptions where OptionFilter = 'Design Code' and Option = ?", conValve)
+        query.Parameters.AddWithValue("Option", cmbDesignCode.SelectedItem & "")
+        If conValve.State = ConnectionState.Closed Then conValve.Open()
+        LabDesignCode.Text = query.ExecuteScalar() & ""
+        conValve.Close()
+        RefreshModelcode()
+    End Sub
+    ''' <summary>
+    ''' FillcmbBoreSize lists the ActBoreNew options in column order, so the list position gives
+    ''' the bore code 1 to 4, as GetNewBoreSize numbers them.
+    ''' </summary>
+    Private Sub cmbBoreSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBoreSize.SelectedIndexChanged
+        LabBoreSize.Text = (cmbBoreSize.SelectedIndex + 1).ToString
+        txtBoreSize.Text = cmbBoreSize.Text
         RefreshModelcode()
     End Sub
     Public Sub UserDataPartInsert()
@@ -508,7 +525,7 @@ Partial Public Class frmConfigurator
             inserted = RunQuery(Query, conUsers)
         End If
         ' Reloads the user data form so that it shows the saved part.
-        frmUserData.GetUserData()
+        frmUserData.Instance.GetUserData()
     End Sub
     Sub RefreshModelcode()
         ' Some segments join with no space between them: action and yoke, and design code through

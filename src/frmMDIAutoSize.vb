@@ -101,10 +101,10 @@ Public Class frmMDIAutoSize
     End Sub
 
     Public Sub tsmiConfigurator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiConfigurator.Click
-        HighLightButton("Model Code")
+        HighLightButton("S98 Part #")
         frmConfigurator.MdiParent = Me
-        frmValveActuatorSizing.Hide()
-        frmUserData.Hide()
+        frmValveActuatorSizing.Instance.Hide()
+        frmUserData.Instance.Hide()
         frmConfigurator.Show()
         frmVolumeTank.Hide()
     End Sub

@@ -6,7 +6,6 @@
 Public Class frmOrientations
 
     Private Sub frmOrientations_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        cb1H.Checked = True
         ' OH must match this text exactly; any other value, including empty, shows all eight
         ' groups. Only the right-hand groups for 2, 3 and 4 are hidden, and gb1H2 stays visible.
         If OH = "Hydraulic Override" Then

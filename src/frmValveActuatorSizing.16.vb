@@ -390,6 +390,7 @@ Partial Public Class frmValveActuatorSizing
             ' configurator to the record just read.
             UserDataPartInsert(DS.Tables(0).Rows(0)("ActSizeID").ToString().Trim())
             frmConfigurator.lblUserDataID.Text = DS.Tables(0).Rows(0)("ActSizeID").ToString().Trim()
+            If seriesType = "S98" Then frmConfigurator.UserDataPartInsert()
         Else
             ' With no UserData rows at all, the configurator shows no record id.
             frmConfigurator.lblUserDataID.Text = String.Empty

@@ -76,6 +76,12 @@ Public Class OleDbCommand
         cmd = New SqliteCommand(OleDbConnection.ToSqlite(qry), con.Sqlite)
     End Sub
 
+    Public ReadOnly Property Parameters As OleDbParameterCollection
+        Get
+            Return New OleDbParameterCollection(cmd.Parameters)
+        End Get
+    End Property
+
     Public Function ExecuteScalar() As Object
         Return cmd.ExecuteScalar()
     End Function
@@ -87,6 +93,19 @@ Public Class OleDbCommand
     Public Function ExecuteReader() As OleDbDataReader
         Return New OleDbDataReader(cmd.ExecuteReader())
     End Function
+End Class
+
+''' <summary>Jet binds the ? placeholders by position, so the names are not passed on.</summary>
+Public Class OleDbParameterCollection
+    Private ReadOnly list As SqliteParameterCollection
+
+    Friend Sub New(ByVal list As SqliteParameterCollection)
+        Me.list = list
+    End Sub
+
+    Public Sub AddWithValue(ByVal name As String, ByVal value As Object)
+        list.Add(New SqliteParameter With {.Value = value})
+    End Sub
 End Class
 
 Public Class OleDbDataReader

@@ -486,6 +486,56 @@ INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadF
 
 
 -- == seed: configurator and decoder ==
+-- S98 part-number options (frmConfigurator) for torque module 1200Nm = 12E2, cylinders 4" and 6", spring S1.
+INSERT INTO DropdownOptions (ProductCat, OptionFilter, Option, OptText1, OptText2, OptText3, SortOrder) VALUES
+ ('S98', 'Torque Module', '1200Nm', '12E2', 'F12', '2', 1),
+ ('S98', 'Cylinder Size', '4 inch', '4', NULL, '1', 1),
+ ('S98', 'Cylinder Size', '6 inch', '6', NULL, '2', 2),
+ ('S98', 'Action', 'Double Acting, Single Cylinder', 'A', NULL, NULL, 1),
+ ('S98', 'Action', 'Double Acting, Dual Cylinder', 'B', NULL, NULL, 2),
+ ('S98', 'Action', 'Spring Return, Fail Close (FCW)', 'C', NULL, NULL, 3),
+ ('S98', 'Action', 'Spring Return, Fail Open (FCCW)', 'D', NULL, NULL, 4),
+ ('S98', 'Mounting Yoke', 'ISO / Symmetric', 'S', NULL, NULL, 1),
+ ('S98', 'Mounting Yoke', 'ISO / Canted', 'C', NULL, NULL, 2),
+ ('S98', 'Ports', 'Standard', '0', NULL, NULL, 1),
+ ('S98', 'Ports', 'Single, Custom Thread', '1', NULL, NULL, 2),
+ ('S98', 'Ports', 'Dual, Custom Thread', '2', NULL, NULL, 3),
+ ('S98', 'Standard Options', 'None', '0', NULL, NULL, 1),
+ ('S98', 'Standard Options', 'Jackscrew Direct Drive', 'J', NULL, NULL, 2),
+ ('S98', 'Standard Options', 'Hydraulic Override', 'H', NULL, NULL, 3),
+ ('S98', 'Design Code', 'Standard', '00', 'Non PED', 'Standard', 1),
+ ('S98', 'Design Code', 'Dual Ports', '01', 'Non PED', 'Standard', 2),
+ ('S98', 'Design Code', 'Hydraulic Override 2H1', '21', 'Non PED', '2H1', 1),
+ ('S98', 'MOC', 'Standard', '0', NULL, NULL, 1),
+ ('S98', 'MOC', 'Stainless Steel', '1', NULL, NULL, 2),
+ ('S98', 'Temp Trim', 'Standard', 'S', 'Non PED', 'psig', 1),
+ ('S98', 'Temp Trim', 'Low Temp', 'L', 'Non PED', 'psig', 2),
+ ('S98', 'Coatings', 'Standard', '0', NULL, NULL, 1),
+ ('S98', 'Coatings', 'Epoxy', '1', NULL, NULL, 2);
+-- Standard options allowed for 12E2 with spring S1.
+INSERT INTO ActOverRides (ActModel, StandardOption, Spring_Type, SpringNone, [S1]) VALUES
+ ('12E2', 'Jackscrew Direct Drive', 'SR', '0', '1'),
+ ('12E2', 'Hydraulic Override', 'SR', '0', '1');
+INSERT INTO ActBoreNew (Act_Size, OptText1, OptText2, OptText3, OptText4) VALUES ('12E2', '0.750', '0.875', '1.181', NULL);
+INSERT INTO YokeBoreDia (ActModel, StemDia, BoreCode) VALUES ('12E2', '0.750', 'A');
+INSERT INTO Seal_Kit_Details (Model, Atcuator, [Size], Torque_Module_SEAL_KIT, PRESSURE_MODULE_SEAL_KIT, SPRING_MODULE_SEAL_KIT, Torque_Module_REPAIR_KIT, PRESSURE_MODULE_REPAIR_KIT, SPRING_MODULE_REPAIR_KIT, Jack_Screw_Direct_Drive_DA, Jack_Screw_Bevel_Gear_Drive_DA, Hydraulic_Override_DA) VALUES
+ ('12E2', 'Standard', '6', 'SK-12E2-TM', 'SK-12E2-PM6', 'SK-12E2-SM1', 'RK-12E2-TM', 'RK-12E2-PM6', 'RK-12E2-SM1', NULL, NULL, NULL);
+INSERT INTO SR_Override_Kit (Model, Actuator, Spring, Jack_Screw_Direct_Drive_SR, Jack_Screw_Bevel_Gear_Drive_SR, Hydraulic_Override_SR) VALUES
+ ('12E2', 'Standard', '1', 'OK-12E2-JSR', 'NA', 'OK-12E2-HSR');
+-- A valve type for the user-defined S98 sizing that fills the configurator.
+INSERT INTO TorqueFactors (APPTYPE, VTYPE, BREAK_CLOSE, RUN, END_OPEN, BREAK_OPEN, SEATING, DisplayFlag) VALUES ('ONOFF', 'Ball', 1, 1, 1, 1, 1, '1');
+-- Part-number decoder (frmDecodepartno): the codes the options above build.
+INSERT INTO DActSize (code, name) VALUES ('2', '12E2');
+INSERT INTO DCylinderSize (code, name) VALUES ('1', '4'), ('2', '6');
+INSERT INTO DSpringSize (code, name) VALUES ('0', 'None'), ('1', 'S1');
+INSERT INTO DAction (code, name) VALUES ('A', 'Double Acting, Single Cylinder'), ('B', 'Double Acting, Dual Cylinder'), ('C', 'Spring Return, Fail Close (FCW)'), ('D', 'Spring Return, Fail Open (FCCW)');
+INSERT INTO DMountingYoke (code, name) VALUES ('S', 'ISO / Symmetric'), ('C', 'ISO / Canted');
+INSERT INTO DPorts (code, name) VALUES ('0', 'Standard'), ('1', 'Single, Custom Thread'), ('2', 'Dual, Custom Thread');
+INSERT INTO DStandardOptions (code, name) VALUES ('0', 'None'), ('J', 'Jackscrew Direct Drive'), ('H', 'Hydraulic Override');
+INSERT INTO DDesignCode (code, name) VALUES ('00', 'Standard'), ('01', 'Dual Ports'), ('21', 'Hydraulic Override 2H1');
+INSERT INTO DMOC (code, name) VALUES ('0', 'Standard'), ('1', 'Stainless Steel');
+INSERT INTO DTempTrim (code, name) VALUES ('S', 'Standard'), ('L', 'Low Temp');
+INSERT INTO DCoating (code, name) VALUES ('0', 'Standard'), ('1', 'Epoxy');
 
 
 
