@@ -4,13 +4,13 @@
 ''' </summary>
 Public Class ConfiguratorTests
 
-    ''' <summary>Runs act while a timer clicks button on every message box; returns their captions.</summary>
+    ''' <summary>Runs act while a timer clicks button on each modal box, or closes it; returns their captions.</summary>
     Private Shared Function Answered(ByVal button As String, ByVal act As Action) As List(Of String)
         Dim captions As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" Then
+                                   If f.Modal Then
                                        captions.Add(f.Text)
                                        Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
                                        If b Is Nothing Then f.Close() Else b.PerformClick()
