@@ -18,7 +18,7 @@ Partial Public Class frmValveActuatorSizing
             If cmbProductBrand.Items.Count > 0 Then
                 productbrand = cmbProductBrand.SelectedItem.ToString.Trim
             End If
-            If cmbFilter1.Items.Count > 0 Then
+            If (cmbFilter1.Enabled And cmbFilter1.Items.Count > 0) Then
                 filter1 = cmbFilter1.SelectedItem.ToString.Trim
             End If
             ' Filter2 is read only when it is enabled, because some models use just one filter.

@@ -396,7 +396,7 @@ Partial Public Class frmValveActuatorSizing
         End If
 
 
-        frmUserData.GetUserData()
+        frmUserData.Instance.GetUserData()
 
         ' The configurator dropdowns are refilled only after lblUserDataID has been set for this
         ' record.

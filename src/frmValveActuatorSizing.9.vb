@@ -551,6 +551,8 @@ Partial Public Class frmValveActuatorSizing
                             txtM.Text = eMAST1
                             CmbStemMat.SelectedIndex = 0
                         End If
+                        ' Mono keeps the old text when the selected index stays 0 across the inserts.
+                        CmbStemMat.Text = CmbStemMat.SelectedItem
 
                     ElseIf countsMAST > 1 Then
                         MessageBox.Show(" ERROR :    Valve at ValveMASTdata TABLE !!! ")

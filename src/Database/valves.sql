@@ -468,6 +468,27 @@ INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadF
 
 
 -- == seed: sizing valves and S92/93 ==
+-- Brand Acme (pbid 1: the brand Load selects first). BV100 has no filters and the one-row torque
+-- form (Lb-in, spread by TorqueFactors); BV200 has two filters and the OT/RT/CT form (Nm).
+INSERT INTO ProductBrands (pbid, ProductBrand, ProductType, displayFlag) VALUES (1, 'Acme', 'Standard', '1');
+INSERT INTO ValveTableNames (tid, brand, model, Filter1Desc, Filter1, Filter2Desc, Filter2, visibleflage, SortOrder, VType) VALUES (1, 'Acme', 'BV100', NULL, '', NULL, '', '1', 1, 'Ball');
+INSERT INTO ValveTableNames (tid, brand, model, Filter1Desc, Filter1, Filter2Desc, Filter2, visibleflage, SortOrder, VType) VALUES (2, 'Acme', 'BV200', 'Body', 'CF8M', 'Seat', 'PTFE', '1', 2, 'Butterfly');
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig], [285 psig]) VALUES (1, '4', '100', '1', 1, 'Ball', '150,285', NULL, 'Lb-in', 600, 800);
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig], [285 psig]) VALUES (2, '6', '150', '1', 1, 'Butterfly', '150,285', 'OT', 'Nm', 100, 120);
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig], [285 psig]) VALUES (2, '6', '150', '1', 2, 'Butterfly', '150,285', 'RT', 'Nm', 40, 50);
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig], [285 psig]) VALUES (2, '6', '150', '1', 3, 'Butterfly', '150,285', 'CT', 'Nm', 80, 90);
+INSERT INTO TorqueFactors (APPTYPE, VTYPE, BREAK_CLOSE, RUN, END_OPEN, BREAK_OPEN, SEATING, DisplayFlag) VALUES ('ONOFF', 'Ball', 1, 0.5, 0.5, 1, 1, '1');
+INSERT INTO TorqueFactors (APPTYPE, VTYPE, BREAK_CLOSE, RUN, END_OPEN, BREAK_OPEN, SEATING, DisplayFlag) VALUES ('ONOFF', 'Butterfly', 1, 0.6, 0.6, 1, 0.9, '1');
+INSERT INTO ValveMASTdata (Model, size_inch, size_mm, MAST1, StemMat1, MAST2, StemMat2, TrqUnit, StemDia, Stem_AF_KEY, Stem_Proj, StemType, ValveMtgFlg, StemDia_MM, SortOrder) VALUES ('BV100', '4', '100', '3000', '17-4PH', '2000', '316 SS', 'Lb-in', '0.875', '0.25', '1.5', 'Keyed', 'F07', '22', 1);
+INSERT INTO ValveMASTdata (Model, size_inch, size_mm, MAST1, StemMat1, TrqUnit, StemDia, Stem_AF_KEY, Stem_Proj, StemType, ValveMtgFlg, StemDia_MM, SortOrder) VALUES ('BV200', '6', '150', '400', '17-4PH', 'Nm', '1.125', '0.875', '1.75', 'Double D', 'F10', '28', 1);
+INSERT INTO VMCAssignData (VMC, Val_Size_inch, Val_Size_mm, Val_Series, Top_Plate_ISO, Stem_Across, Stem_Diameter, Height_Above_PL, Key_Size, Description1) VALUES ('V_07', '4', '100', 'BV100', 'F07', '0.25', '0.875', '1.5', '0.25', 'BV100 4 inch');
+-- S92 (double acting) and S93 (spring return) torques in lb-in, smallest first: the first row
+-- that passes is taken (S92 63 and S93 83 are too small for BV100 at 80 psig).
+INSERT INTO S92_93ActTorque (ActSeries, ActType, ActSize_mm, Num_Springs, Pressure_Columns, Pressure_Columns_bar, [40_Start_Psig], [40_End_Psig], [60_Start_Psig], [60_End_Psig], [80_Start_Psig], [80_End_Psig], [100_Start_Psig], [100_End_Psig], [120_Start_Psig], [120_End_Psig], SPR_Start_Psig, SPR_End_Psig) VALUES ('S92', 'DA', '63', '0', '40,60,80,100,120', '2.8,4.1,5.5,6.9,8.3', 300, 250, 450, 380, 600, 500, 750, 630, 900, 750, NULL, NULL);
+INSERT INTO S92_93ActTorque (ActSeries, ActType, ActSize_mm, Num_Springs, Pressure_Columns, Pressure_Columns_bar, [40_Start_Psig], [40_End_Psig], [60_Start_Psig], [60_End_Psig], [80_Start_Psig], [80_End_Psig], [100_Start_Psig], [100_End_Psig], [120_Start_Psig], [120_End_Psig], SPR_Start_Psig, SPR_End_Psig) VALUES ('S92', 'DA', '83', '0', '40,60,80,100,120', '2.8,4.1,5.5,6.9,8.3', 600, 500, 900, 750, 1200, 1000, 1500, 1250, 1800, 1500, NULL, NULL);
+INSERT INTO S92_93ActTorque (ActSeries, ActType, ActSize_mm, Num_Springs, Pressure_Columns, Pressure_Columns_bar, [40_Start_Psig], [40_End_Psig], [60_Start_Psig], [60_End_Psig], [80_Start_Psig], [80_End_Psig], [100_Start_Psig], [100_End_Psig], [120_Start_Psig], [120_End_Psig], SPR_Start_Psig, SPR_End_Psig) VALUES ('S92', 'DA', '93', '0', '40,60,80,100,120', '2.8,4.1,5.5,6.9,8.3', 1000, 850, 1500, 1270, 2000, 1700, 2500, 2120, 3000, 2550, NULL, NULL);
+INSERT INTO S92_93ActTorque (ActSeries, ActType, ActSize_mm, Num_Springs, Pressure_Columns, Pressure_Columns_bar, [40_Start_Psig], [40_End_Psig], [60_Start_Psig], [60_End_Psig], [80_Start_Psig], [80_End_Psig], [100_Start_Psig], [100_End_Psig], [120_Start_Psig], [120_End_Psig], SPR_Start_Psig, SPR_End_Psig) VALUES ('S93', 'SR', '83', '5', '40,60,80,100,120', '2.8,4.1,5.5,6.9,8.3', 250, 150, 400, 250, 550, 350, 700, 450, 850, 550, 1000, 650);
+INSERT INTO S92_93ActTorque (ActSeries, ActType, ActSize_mm, Num_Springs, Pressure_Columns, Pressure_Columns_bar, [40_Start_Psig], [40_End_Psig], [60_Start_Psig], [60_End_Psig], [80_Start_Psig], [80_End_Psig], [100_Start_Psig], [100_End_Psig], [120_Start_Psig], [120_End_Psig], SPR_Start_Psig, SPR_End_Psig) VALUES ('S93', 'SR', '93', '6', '40,60,80,100,120', '2.8,4.1,5.5,6.9,8.3', 600, 400, 1000, 700, 1400, 1000, 1800, 1300, 2200, 1600, 1500, 900);
 
 
 
