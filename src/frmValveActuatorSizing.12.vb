@@ -432,7 +432,7 @@ Partial Public Class frmValveActuatorSizing
         Me.txtM.Text = ""
         Me.cmbVtype.Items.Clear()
         Me.cmbFilter1.Text = "" ' added for GL-9041 on 17 oct 2015
-        Me.cmbFilter2.Text = "" ' added for GL-9041 on 21 oct 2015
+        Me.cmbFilter2.Items.Clear() ' added for GL-9041 on 21 oct 2015
 
         ClearValues(grbActuatorTorque, "A")
         ClearValues(gbxValveTorque2, "V")

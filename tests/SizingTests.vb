@@ -74,13 +74,14 @@ Public Class SizingTests
         Assert.Equal({"SELECT", "4"}, f.cmbVSize.Items.Cast(Of String)())
     End Sub
 
-    <Theory>
-    <InlineData("BV100", "", "", "4", "Ball")>
-    <InlineData("BV200", "CF8M", "PTFE", "6", "Butterfly")>
-    Public Sub ChoosingValveAndSizeListsPressuresAndValveType(model As String, filter1 As String, filter2 As String, size As String, vtype As String)
-        Dim f = Choose(model, size)
-        Assert.Equal({filter1, filter2, vtype}, {f.cmbFilter1.Text, f.cmbFilter2.Text, f.cmbVtype.Text})
-        Assert.Equal(filter1 <> "", f.cmbFilter1.Enabled)
+    <Fact>
+    Public Sub ChoosingValveAndSizeListsPressuresAndValveType()
+        Dim f = Choose("BV200", "6")
+        Assert.Equal({"Body :", "CF8M", "Seat :", "PTFE", "Butterfly"}, {f.lbFilter1.Text, f.cmbFilter1.Text, f.lbFilter2.Text, f.cmbFilter2.Text, f.cmbVtype.Text})
+        Assert.Equal({"150", "285"}, f.CmbDP.Items.Cast(Of String)())
+        f = Choose("BV100", "4")
+        Assert.Equal({"", "", "Ball"}, {f.cmbFilter1.Text, f.cmbFilter2.Text, f.cmbVtype.Text})
+        Assert.False(f.cmbFilter1.Enabled)
         Assert.Equal({"150", "285"}, f.CmbDP.Items.Cast(Of String)())
     End Sub
 
@@ -144,6 +145,7 @@ Public Class SizingTests
     <Fact>
     Public Sub DataSheetIsFilledAndTheSizingListedInUserData()
         MainWindow().tsbUserData.PerformClick()
+        Choose("BV200", "6")
         Dim f = Choose("BV100", "4", "150")
         Assert.Empty(SelectS92(f, "80", True))
         Dim start = DateTime.Now.AddSeconds(-1)
@@ -153,7 +155,7 @@ Public Class SizingTests
         Try
             MainWindow().tsbUserData.PerformClick()
             Dim row = frmUserData.Instance.dgvUserData.Rows.Cast(Of DataGridViewRow)().Select(Function(r) DirectCast(r.DataBoundItem, DataRowView).Row).OrderBy(Function(r) CLng(r("ActSizeID"))).Last()
-            Assert.Equal({"Acme", "BV100", "S93", "93", "17-4PH", "1400"}, {row("ProductBrand"), row("ValveSeries"), row("SeriesType"), row("ActuatorSize"), row("SteamMaterial"), row("PneumaticStart")})
+            Assert.Equal({"Acme", "BV100", "", "S93", "93", "17-4PH", "1400"}, {row("ProductBrand"), row("ValveSeries"), row("Filter2"), row("SeriesType"), row("ActuatorSize"), row("SteamMaterial"), row("PneumaticStart")})
         Finally
             MainWindow().tsmiVASizing.PerformClick()
         End Try
