@@ -15,8 +15,8 @@ Partial Public Class frmValveActuatorSizing
 #End Region
 
     ''' <summary>
-    ''' Any text change clears the valve torque, the torque rows and the MAST entry. Blanking CmbDP
-    ''' here raises this event once more, and that second pass sets the same empty text.
+    ''' Any text change clears the valve torque, the torque rows and the MAST entry. Text that is not
+    ''' a chosen item is blanked, which raises this event once more with the same empty text.
     ''' </summary>
     Private Sub cmbPressure_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.TextChanged
         Dim varCheck As String
@@ -25,7 +25,7 @@ Partial Public Class frmValveActuatorSizing
             TxtValveTorque.Text = ""
             ClearValues(gbxValveTorque2, "V")
             txtM.Enabled = False
-            CmbDP.Text = ""
+            If CmbDP.SelectedIndex = -1 Then CmbDP.Text = ""
         End If
     End Sub
     Private Sub cmbPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.SelectedIndexChanged

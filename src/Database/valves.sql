@@ -477,6 +477,30 @@ INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadF
 
 
 -- == seed: S98 and ElsaTo ==
+-- S98 sizing valve: brand Largo, model L98, filters WCB and Metal, 4 inch / 100 mm, one DP 150 psig (10.34 bar),
+-- OT/RT/CT 600/300/500 Nm (5310/2655/4425 Lb-in). MAST 5000 Nm stays above every S98 torque shown.
+INSERT INTO ProductBrands (pbid, ProductBrand, ProductType, displayFlag) VALUES (100, 'Largo', 'Standard', '1');
+INSERT INTO ProductBrands (pbid, ProductBrand, ProductType, displayFlag) VALUES (101, 'ElsaTo', 'Standard', '1');
+INSERT INTO ValveTableNames (tid, brand, model, Filter1Desc, Filter1, Filter2Desc, Filter2, visibleflage, SortOrder, VType) VALUES (401, 'Largo', 'L98', 'Body', 'WCB', 'Seat', 'Metal', '1', 1, 'Plug');
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig]) VALUES (401, '4', '100', '1', 1, 'Plug', '150', 'OT', 'Nm', 600);
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig]) VALUES (401, '4', '100', '1', 2, 'Plug', '150', 'RT', 'Nm', 300);
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig]) VALUES (401, '4', '100', '1', 3, 'Plug', '150', 'CT', 'Nm', 500);
+INSERT INTO TorqueFactors (APPTYPE, VTYPE, BREAK_CLOSE, RUN, END_OPEN, BREAK_OPEN, SEATING, DisplayFlag) VALUES ('ONOFF', 'Plug', 1, 0.5, 0.5, 0.5, 0.8, '0');
+INSERT INTO ValveMASTdata (Model, size_inch, size_mm, MAST1, StemMat1, TrqUnit, StemDia, Stem_AF_KEY, Stem_Proj, StemType, ValveMtgFlg, StemDia_MM, SortOrder) VALUES ('L98', '4', '100', '5000', '17-4PH', 'Nm', '1.25', '0.375', '2', 'Key', 'F12', '31.75', 1);
+INSERT INTO VMCAssignData (VMC, Val_Size_inch, Val_Size_mm, Val_Series) VALUES ('V_98', '4', '100', 'L98');
+-- Torque module 12E2 as an available size (CheckAvaliableSize) and the configurator's torque module.
+INSERT INTO DropdownOptions (ProductCat, OptionFilter, Option, OptText1, OptText2, OptText3, SortOrder) VALUES ('S98', 'Torque Module', '1200Nm', '12E2', 'F12', '2', 1);
+-- S983 (18E2), where the MOP-exceeded re-size lands.
+INSERT INTO ActPrModData (ActModel, T_Nm, PM, ActSize, CylinderSize, Piston1Dia, RodDia, MomentArm, PortSize) VALUES ('S983', '1800Nm', '01', '18E2', '6"', 6, 1, 4.5, '1/4 NPT');
+INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadFi, LoadFc) VALUES ('S983', '18E2', '1800Nm', 'SR1', 'S1', 900, 1300);
+-- ElsaTo valve E2, 4 inch, one DP 150 psig, one torque 400 Nm, with its factors.
+INSERT INTO ValveTableNames (tid, brand, model, Filter1Desc, Filter1, Filter2Desc, Filter2, visibleflage, SortOrder, VType) VALUES (402, 'ElsaTo', 'E2', 'Body', 'WCB', 'Seat', 'Metal', '1', 1, 'Plug');
+INSERT INTO ValveTorques (tid, size_inch, size_mm, isVisible, SortOrder, vtype, [Pressure Columns], Torque_Type, Unit, [150 psig]) VALUES (402, '4', '100', '1', 1, 'Plug', '150', 'OT', 'Nm', 400);
+INSERT INTO ValveMASTdata (Model, size_inch, size_mm, MAST1, StemMat1, TrqUnit, StemDia, Stem_AF_KEY, Stem_Proj, StemType, ValveMtgFlg, StemDia_MM, SortOrder) VALUES ('E2', '4', '100', '5000', '17-4PH', 'Nm', '1.25', '0.375', '2', 'Key', 'F12', '31.75', 1);
+INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Clean Gas', 1.25, 'Application Factor', 1);
+INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Slurry', 1.5, 'Application Factor', 2);
+INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Daily', 0.1, 'Frequency', 1);
+INSERT INTO elsatofactors (media, factor, factor_type, SortOrder, ValveSize_inch, ValveSize_mm, valvemodel) VALUES ('MCU 4', 20, 'MCU', 1, '4', '100', 'E2');
 
 
 
