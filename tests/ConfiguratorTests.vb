@@ -1,6 +1,6 @@
 ''' <summary>
-''' S98 Part # (frmConfigurator) after a user-defined S98 sizing, its orientations dialog, kit and
-''' data sheet, and Part# S98 Decode.
+''' S98 Part # (frmConfigurator) after an S98 sizing, its orientations dialog, kit and data sheet,
+''' and Part# S98 Decode.
 ''' </summary>
 Public Class ConfiguratorTests
 
@@ -34,7 +34,7 @@ Public Class ConfiguratorTests
                                Dim f = Application.OpenForms.OfType(Of frmOrientations)().FirstOrDefault()
                                If f Is Nothing Then Exit Sub
                                t.Stop()
-                               If choose IsNot Nothing Then choose(f).Checked = True
+                               choose(f).Checked = True
                                f.Close()
                            End Sub
         t.Start()
@@ -46,19 +46,23 @@ Public Class ConfiguratorTests
     End Sub
 
     ''' <summary>
-    ''' A user-defined ball valve, 4000/2500/4000 Lb-in, S98 spring return fail close at 75 psig
-    ''' (12E2-02-SR1), then "S98 Part #".
+    ''' An S98 sizing, spring return fail close (12E2-02-SR1), then "S98 Part #": of the Largo L98
+    ''' valve at 80 psig, or of a user-defined ball valve, 4000/2500/4000 Lb-in at 75 psig.
     ''' </summary>
-    Private Shared Function S98Part() As frmConfigurator
+    Private Shared Function S98Part(Optional ByVal userDefined As Boolean = False) As frmConfigurator
         Dim s = Sizing()
         MainWindow().tsmiVASizing.PerformClick()
-        s.chkUDOnly.Checked = True
-        s.cmbVtype.SelectedItem = "Ball"
-        s.txtBreakIn.Text = "4000" : s.txtRun1.Text = "2500" : s.txtSeating.Text = "4000"
-        s.rbS981.Checked = True
-        s.txtSupplyPressure.Text = "75"
-        s.rbtnSR.Checked = True : s.rbtnClock.Checked = True
-        Answered("OK", Sub() s.SelectAct.PerformClick())
+        If userDefined Then
+            s.chkUDOnly.Checked = True
+            s.cmbVtype.SelectedItem = "Ball"
+            s.txtBreakIn.Text = "4000" : s.txtRun1.Text = "2500" : s.txtSeating.Text = "4000"
+            s.rbS981.Checked = True
+            s.txtSupplyPressure.Text = "75"
+            s.rbtnSR.Checked = True : s.rbtnClock.Checked = True
+            Answered("OK", Sub() s.SelectAct.PerformClick())
+        Else
+            Assert.False(SelectS98(False, False, "80"))
+        End If
         MainWindow().tsmiConfigurator.PerformClick()
         Application.DoEvents()
         Return ActuatorSizing.My.MyProject.Forms.frmConfigurator
@@ -83,12 +87,12 @@ Public Class ConfiguratorTests
     Public Sub S98PartOpensFilledFromTheS98Sizing()
         Dim c = S98Part()
         Try
-            Assert.True(ActuatorSizing.My.MyProject.Forms.frmConfigurator.Visible)
-            Assert.Equal("98 2 1 2 1 - 213 CS 0 0 0S0", c.LabModelCode.Text)
+            Assert.True(c.Visible)
+            Assert.Equal("98 2 3 2 1 - 213 CS 0 0 0S0", c.LabModelCode.Text)
             Assert.Equal({"1200Nm", "6""", "Spring Return, Fail Close (FCW)", "ISO / Symmetric", "S1"},
                          {c.cmbTmod.Text, c.cmbPmod.Text, c.cmbAction.Text, c.cmbYokeType.Text, c.cmbSmod.Text})
             Assert.False(c.cmbTmod.Enabled OrElse c.cmbPmod.Enabled OrElse c.cmbAction.Enabled OrElse c.cmbYokeType.Enabled)
-            Assert.Equal({"12E2", "0.750", "NA", "Required. Contact Factory"}, {c.txtActuatorSize.Text, c.cmbBoreSize.Text, c.LabVMC.Text, c.LabMountingKit.Text})
+            Assert.Equal({"12E2", "F12", "1.181", "V-98", "MK-12E2-V98"}, {c.txtActuatorSize.Text, c.txtAMtgBase.Text, c.txtBoreSize.Text, c.LabVMC.Text, c.LabMountingKit.Text})
             c.cmbValveDisplay.Text = "6 Values"
             Assert.True(c.lbC.Visible)
             c.cmbValveDisplay.Text = "3 Values"
@@ -100,7 +104,7 @@ Public Class ConfiguratorTests
 
     <Fact>
     Public Sub EachOptionChangesTheModelCode()
-        Dim c = S98Part()
+        Dim c = S98Part(True)
         Try
             c.cmbPort.SelectedItem = "Single, Custom Thread"
             Assert.True(c.txt_PortsCustom.Enabled)
@@ -118,21 +122,21 @@ Public Class ConfiguratorTests
     End Sub
 
     <Fact>
-    Public Sub OrientationChosenInTheDialogSetsTheOrientationAndDesignCode()
+    Public Sub OrientationChosenInTheDialogSetsTheOrientationKitAndDesignCode()
         Dim c = S98Part()
         Try
+            InOrientations(Function(f) f.cb1H2, Sub() c.btOrientations.PerformClick())
+            Assert.Equal({"1H2", "Required. Contact Factory"}, {c.txtOrientation.Text, c.LabMountingKit.Text})
             c.cmbOvrRd.SelectedItem = "Hydraulic Override"
             InOrientations(Function(f) f.cb2H, Sub() c.btOrientations.PerformClick())
-            Assert.Equal("2H1", c.txtOrientation.Text)
-            Assert.Equal("Hydraulic Override 2H1", c.cmbDesignCode.Text)
-            Assert.Equal("98 2 1 2 1 - 213 CS 0 H 210S0", c.LabModelCode.Text)
+            Assert.Equal({"2H1", "MK-12E2-V98", "Hydraulic Override 2H1"}, {c.txtOrientation.Text, c.LabMountingKit.Text, c.cmbDesignCode.Text})
+            Assert.Equal("98 2 3 2 1 - 213 CS 0 H 210S0", c.LabModelCode.Text)
             Dim shown As Boolean
             InOrientations(Function(f)
                                shown = f.cb2H.Checked
                                Return f.cb2H
                            End Function, Sub() c.btOrientations.PerformClick())
             Assert.True(shown)
-            Assert.Equal("2H1", c.txtOrientation.Text)
         Finally
             Done(c)
         End Try
@@ -165,12 +169,14 @@ Public Class ConfiguratorTests
             Dim code = c.LabModelCode.Text
             Dim sheet = Export(c)
             Assert.Contains("8,4" & vbTab & code, sheet)
+            Assert.Contains("18,4" & vbTab & "V-98", sheet)
+            Assert.Contains("26,4" & vbTab & "MK-12E2-V98", sheet)
             Assert.Contains("picture" & vbTab & "1H1", sheet)
             MainWindow().tsbUserData.PerformClick()
             Application.DoEvents()
             Dim row = frmUserData.Instance.dgvUserData.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells("ActSizeID").Value.ToString() = c.lblUserDataID.Text)
-            Assert.Equal({"S98", "12E2-02-SR1", "12E2", "Spring Return, Fail Close (FCW)", "Standard", code},
-                         {"SeriesType", "ActuatorModel", "ActuatorSize", "Action", "DesignCode", "Part"}.Select(Function(n) row.Cells(n).Value.ToString()))
+            Assert.Equal({"S98", "Largo", "12E2-02-SR1", "12E2", "Spring Return, Fail Close (FCW)", "Standard", "MK-12E2-V98", code},
+                         {"SeriesType", "ProdBrand", "ActuatorModel", "ActuatorSize", "Action", "DesignCode", "MountingKit", "Part"}.Select(Function(n) row.Cells(n).Value.ToString()))
         Finally
             Done(c)
         End Try
@@ -180,14 +186,15 @@ Public Class ConfiguratorTests
     Public Sub DecoderReadsTheBuiltPartNumberBackAndOnlyTheSeriesOfAShortOne()
         Dim c = S98Part()
         Try
+            Dim noDesignCode = c.LabModelCode.Text
             c.cmbDesignCode.SelectedItem = "Standard"
             MainWindow().tsbDecode.PerformClick()
             Dim d = frmDecodepartno.Instance
             d.txtPartNo.Text = c.LabModelCode.Text
             d.btnDisp.PerformClick()
-            Assert.Equal({"98", "12E2", "0.750 Inch", "6 Inch", "S1", "213", c.cmbAction.Text, c.cmbYokeType.Text, c.cmbPort.Text, c.cmbOvrRd.Text, c.cmbDesignCode.Text, c.cmbMOC.Text, c.cmbTempTrim.Text, c.cmbCoating.Text},
+            Assert.Equal({"98", "12E2", "1.181 Inch", "6 Inch", "S1", "213", c.cmbAction.Text, c.cmbYokeType.Text, c.cmbPort.Text, c.cmbOvrRd.Text, c.cmbDesignCode.Text, c.cmbMOC.Text, c.cmbTempTrim.Text, c.cmbCoating.Text},
                          {d.lblSeries.Text, d.lblActsize.Text, d.lblBoresize.Text, d.lblCylSize.Text, d.lblSpringSize.Text, d.lblBasecode.Text, d.lblAction.Text, d.lblMotyoke.Text, d.lblPorts.Text, d.lblStandard.Text, d.lblDesigncode.Text, d.lblMaterial.Text, d.lblTemptrim.Text, d.lblCostings.Text})
-            d.txtPartNo.Text = "98 2 1 2 1 - 213 CS 0 0 0S0"
+            d.txtPartNo.Text = noDesignCode
             d.btnDisp.PerformClick()
             Assert.Equal("98", d.lblSeries.Text)
             Assert.Equal("", d.lblActsize.Text & d.lblAction.Text & d.lblCostings.Text)
@@ -211,6 +218,27 @@ Public Class ConfiguratorTests
         Finally
             For i = 0 To labels.Length - 1
                 labels(i).Text = kept(i)
+            Next
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("45E1", "AK-45E1")>
+    <InlineData("45E2", "DK-45E2")>
+    <InlineData("73E2", "SK-73E2")>
+    <InlineData("24E3", "Required. Contact Factory")>
+    Public Sub MountingKitIsTheFirstFoundOfAdaptorDirectStepStud(ByVal size As String, ByVal kit As String)
+        Dim c = ActuatorSizing.My.MyProject.Forms.frmConfigurator
+        Dim boxes = {c.txtProductBrand, c.txtVSize, c.txtValveModel, c.txtFilter, c.txtActuatorSize}
+        Dim kept = boxes.Select(Function(b) b.Text).ToArray()
+        Try
+            c.txtProductBrand.Text = "Largo" : c.txtVSize.Text = "4  inch" : c.txtValveModel.Text = "L98" : c.txtFilter.Text = "WCB - Metal"
+            c.txtActuatorSize.Text = size
+            c.GetMountingKitNew()
+            Assert.Equal({"V-98", kit}, {c.LabVMC.Text, c.LabMountingKit.Text})
+        Finally
+            For i = 0 To boxes.Length - 1
+                boxes(i).Text = kept(i)
             Next
         End Try
     End Sub

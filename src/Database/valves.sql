@@ -531,9 +531,9 @@ INSERT INTO elsatofactors (media, factor, factor_type, SortOrder, ValveSize_inch
 
 
 -- == seed: configurator and decoder ==
--- S98 part-number options (frmConfigurator) for torque module 1200Nm = 12E2, cylinders 4" and 6", spring S1.
+-- S98 part-number options (frmConfigurator) for torque module 1200Nm = 12E2 (its Torque Module row is in
+-- the S98 seed), cylinders 4" and 6", spring S1.
 INSERT INTO DropdownOptions (ProductCat, OptionFilter, Option, OptText1, OptText2, OptText3, SortOrder) VALUES
- ('S98', 'Torque Module', '1200Nm', '12E2', 'F12', '2', 1),
  ('S98', 'Cylinder Size', '4 inch', '4', NULL, '1', 1),
  ('S98', 'Cylinder Size', '6 inch', '6', NULL, '2', 2),
  ('S98', 'Action', 'Double Acting, Single Cylinder', 'A', NULL, NULL, 1),
@@ -562,13 +562,20 @@ INSERT INTO ActOverRides (ActModel, StandardOption, Spring_Type, SpringNone, [S1
  ('12E2', 'Jackscrew Direct Drive', 'SR', '0', '1'),
  ('12E2', 'Hydraulic Override', 'SR', '0', '1');
 INSERT INTO ActBoreNew (Act_Size, OptText1, OptText2, OptText3, OptText4) VALUES ('12E2', '0.750', '0.875', '1.181', NULL);
-INSERT INTO YokeBoreDia (ActModel, StemDia, BoreCode) VALUES ('12E2', '0.750', 'A');
+-- 12E2's largest yoke bore is 1.181, bore option 3; the Largo L98 valve (VMC V_98) takes a direct kit.
+INSERT INTO YokeBoreDia (ActModel, StemDia, BoreCode) VALUES ('12E2', '1.181', 'C');
+INSERT INTO ActMountingKitNew (Act_MK_Name, Act_Size, Act_Bore, Valve_Stem, VMC, Kit_Part) VALUES
+ ('Direct Mounting Kit', '12E2', '1.181', '1.25', 'V_98', 'MK-12E2-V98'),
+ ('Adaptor Mounting Kit', '45E1', NULL, NULL, 'V_98', 'AK-45E1'),
+ ('Direct Mounting Kit', '45E1', NULL, NULL, 'V_98', 'DK-45E1'),
+ ('Direct Mounting Kit', '45E2', NULL, NULL, 'V_98', 'DK-45E2'),
+ ('Step Mounting Kit', '45E2', NULL, NULL, 'V_98', 'SK-45E2'),
+ ('Step Mounting Kit', '73E2', NULL, NULL, 'V_98', 'SK-73E2'),
+ ('Stud Mounting Kit', '73E2', NULL, NULL, 'V_98', 'TK-73E2');
 INSERT INTO Seal_Kit_Details (Model, Atcuator, [Size], Torque_Module_SEAL_KIT, PRESSURE_MODULE_SEAL_KIT, SPRING_MODULE_SEAL_KIT, Torque_Module_REPAIR_KIT, PRESSURE_MODULE_REPAIR_KIT, SPRING_MODULE_REPAIR_KIT, Jack_Screw_Direct_Drive_DA, Jack_Screw_Bevel_Gear_Drive_DA, Hydraulic_Override_DA) VALUES
  ('12E2', 'Standard', '6', 'SK-12E2-TM', 'SK-12E2-PM6', 'SK-12E2-SM1', 'RK-12E2-TM', 'RK-12E2-PM6', 'RK-12E2-SM1', NULL, NULL, NULL);
 INSERT INTO SR_Override_Kit (Model, Actuator, Spring, Jack_Screw_Direct_Drive_SR, Jack_Screw_Bevel_Gear_Drive_SR, Hydraulic_Override_SR) VALUES
  ('12E2', 'Standard', '1', 'OK-12E2-JSR', 'NA', 'OK-12E2-HSR');
--- A valve type for the user-defined S98 sizing that fills the configurator.
-INSERT INTO TorqueFactors (APPTYPE, VTYPE, BREAK_CLOSE, RUN, END_OPEN, BREAK_OPEN, SEATING, DisplayFlag) VALUES ('ONOFF', 'Ball', 1, 1, 1, 1, 1, '1');
 -- Part-number decoder (frmDecodepartno): the codes the options above build.
 INSERT INTO DActSize (code, name) VALUES ('2', '12E2');
 INSERT INTO DCylinderSize (code, name) VALUES ('1', '4'), ('2', '6');
