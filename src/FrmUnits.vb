@@ -160,9 +160,9 @@ Public Class frmUnits
         'this is for updating from the Valve/Actuator dialog box
         'Close the opned sizing forms
 
-        Do While frmMDIAutoSize.ActiveMdiChild IsNot Nothing
-            frmMDIAutoSize.ActiveMdiChild.Close()
-        Loop
+        For Each child As Form In frmMDIAutoSize.MdiChildren
+            child.Close()
+        Next
         frmVolumeTank.Close()
 
     End Sub

@@ -15,6 +15,9 @@ Public Class frmDecodepartno
             Return formInstance
         End Get
     End Property
+    Private Sub frmDecodepartno_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        formInstance = Nothing
+    End Sub
     Private Sub btnDisp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisp.Click
         Dim parPartNo As String
         ' Keeps only ASCII letters and digits, so all positions count after stripping: "AB-12 3"

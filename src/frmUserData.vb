@@ -13,6 +13,9 @@ Public Class frmUserData
             Return formInstance
         End Get
     End Property
+    Private Sub frmUserData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        formInstance = Nothing
+    End Sub
 
     ''' <summary>
     ''' Load fires only the first time the form is shown, so call GetUserData again to refresh the

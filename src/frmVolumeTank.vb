@@ -77,7 +77,8 @@ Public Class frmVolumeTank
 
 
         ' Uses ltConvertion, the database volume kept before the display box was overwritten, not
-        ' the number now shown in the box.
+        ' the number now shown in the box. Standalone, it is the typed litres in cubic inches.
+        If Not txt_ActVolume.ReadOnly Then ltConvertion = pActVolume * 231 / 3.7854
         dReqVolumeLt = (iNoofStrks * ltConvertion) / ((((ltSupplyPressureTank + 14.7) / (ltActSupply + 14.7)) ^ (5 / 7)) - 1)
 
         Dim dTankSize As Double

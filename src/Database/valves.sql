@@ -495,3 +495,17 @@ INSERT INTO ActSpringdata (ActModel, ActSize, T_Nm, SpringCan, SpringSize, LoadF
 
 
 -- == seed: other screens ==
+-- Volume tank after an S98 sizing: torque module 12E2 with pressure modules 01 and 02 (cubic inches).
+INSERT INTO Act_Volume_Details (Model, Cylinder, RodEnd, CapEnd) VALUES ('12E2', '01', 150, 210);
+INSERT INTO Act_Volume_Details (Model, Cylinder, RodEnd, CapEnd) VALUES ('12E2', '02', 330, 460);
+-- S54 sensor: one DC 3-wire PNP non-adjustable sensor without solenoid connector; S92/93 Imperial kits
+-- by size range (one row each), S98 Metric with two kits for All Sizes (several rows: the grid).
+INSERT INTO S54SensorPartNo (CalrivanPartNo, Type, Electricaloutput, Electricalconnection, SolenoidConnector, OperatingVoltage, SwitchingFunction, GeneralPurposeCerts, HazardousCerts, SILRating, MainCord, [SolenoidConnector(S60)], [SolenoidConnector(S62)], [SolenoidConnector(S63)], YCon, [YConPN(S60)], [YConPN(S62)], [YConPN(S63)], PrewireKit) VALUES ('S54-PNP-01', 'Non-Adjustable', 'DC 3-wire PNP', 'M12 Connector', 'No', '10-30 VDC', 'N.O.', 'CE', 'None', 'SIL2', 'CORD-M12', 'S60-M12', 'S62-M12', 'S63-M12', 'No', 'Y60-M12', 'Y62-M12', 'Y63-M12', 'No');
+INSERT INTO S54MountingKit (Actuatorsize, Sizes, Unit, Type, Kit, CalrivanPartNo) VALUES ('S92/93', '63-119', 'Imperial', 'Non-Adjustable', 'KIT-92-063', 'S54-PNP-01');
+INSERT INTO S54MountingKit (Actuatorsize, Sizes, Unit, Type, Kit, CalrivanPartNo) VALUES ('S92/93', '128-210', 'Imperial', 'Non-Adjustable', 'KIT-92-128', 'S54-PNP-01');
+INSERT INTO S54MountingKit (Actuatorsize, Sizes, Unit, Type, Kit, CalrivanPartNo) VALUES ('S98', 'All Sizes', 'Metric', 'Non-Adjustable', 'KIT-98-F07', 'S54-PNP-01');
+INSERT INTO S54MountingKit (Actuatorsize, Sizes, Unit, Type, Kit, CalrivanPartNo) VALUES ('S98', 'All Sizes', 'Metric', 'Non-Adjustable', 'KIT-98-F12', 'S54-PNP-01');
+-- S5X monitor standard mounting: S98 (All Sizes) and S92/93 by size range, 5A single piece.
+INSERT INTO S5XValveStatusMonitor (CalrivanPartNo, ActSeries, Min, Max, Unit, MonSeries, Type) VALUES ('MTG-5A-S98', 'S98', 'All Sizes', 'All Sizes', 'Metric', '5A', 'Single Piece');
+INSERT INTO S5XValveStatusMonitor (CalrivanPartNo, ActSeries, Min, Max, Unit, MonSeries, Type) VALUES ('MTG-5A-92-063', 'S92/93', '63', '93', 'Imperial', '5A', 'Single Piece');
+INSERT INTO S5XValveStatusMonitor (CalrivanPartNo, ActSeries, Min, Max, Unit, MonSeries, Type) VALUES ('MTG-5A-92-119', 'S92/93', '119', '128', 'Imperial', '5A', 'Single Piece');
