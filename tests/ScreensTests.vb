@@ -6,12 +6,19 @@ Imports System.Reflection
 ''' shows and keeps its text, so no test waits on a modal box.
 ''' </summary>
 Public Class ScreensTests
+    Implements IDisposable
     Private ReadOnly boxes As New List(Of String)
     Private ReadOnly closer As New Timer With {.Interval = 50}
     Private onDialog As Action(Of Form)
 
     Public Sub New()
         AddHandler closer.Tick, AddressOf CloseBoxes
+    End Sub
+
+    ''' <summary>Shows the sizing screen again after each test, as at start.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Click(MainWindow().tsmiVASizing)
+        closer.Dispose()
     End Sub
 
     Private Sub CloseBoxes(sender As Object, e As EventArgs)
@@ -156,7 +163,6 @@ Public Class ScreensTests
         Dim again = Fresh(Of frmUserData)(mdi.tsbUserData)
         Assert.NotSame(ud, again)
         Assert.Equal(dates.Count, again.dgvUserData.Rows.Count)
-        Click(mdi.tsmiVASizing)
     End Sub
 
     <Fact>
