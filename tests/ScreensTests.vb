@@ -118,11 +118,14 @@ Public Class ScreensTests
     Public Sub UnitsAppliedAreSavedCloseTheScreensAndSizingFollows()
         Dim mdi = MainWindow()
         Dim s54 = Fresh(Of frmS54Size)(mdi.tsbS54)
+        Click(mdi.ToolStripButton1)
+        Dim tank = ActuatorSizing.My.MyProject.Forms.frmVolumeTank
         Try
             Assert.Equal({"Units are applied successfully."}, ApplyUnits("Metric"))
             Assert.Equal("Metric|bar|Nm|mm", DbUnits())
             Assert.Empty(mdi.MdiChildren)
             Assert.True(s54.IsDisposed)
+            Assert.True(tank.IsDisposed)
             Click(mdi.tsmiVASizing)
             Dim sizing = frmValveActuatorSizing.Instance
             Assert.Equal({"bar", "Nm", "mm"}, {sizing.DPunit.Text, sizing.TUnit1.Text, sizing.lbSizeUnit.Text})
