@@ -220,7 +220,7 @@ Public Class frmVolumeTank
                     ' Keep the raw database volume before the box is replaced with the converted
                     ' display value.
                     ltConvertion = Convert.ToDecimal(txt_ActVolume.Text)
-                    txt_ActVolume.Text = Math.Round(Convert.ToInt32(txt_ActVolume.Text) * 0.2642, 2)
+                    txt_ActVolume.Text = Math.Round(Convert.ToInt32(txt_ActVolume.Text) * 3.7854 / 231, 2)
                 End If
                 txtActSupply.Text = SPBar
 

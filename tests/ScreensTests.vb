@@ -26,23 +26,31 @@ Public Class ScreensTests
             If f.GetType().Name = "MessageBoxForm" Then
                 boxes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.Close()
-            ElseIf f.Modal AndAlso onDialog IsNot Nothing Then
+            ElseIf f.Modal AndAlso onDialog Is Nothing Then
+                boxes.Add(f.Name)
+                f.Close()
+            ElseIf f.Modal Then
                 onDialog(f)
             End If
         Next
     End Sub
 
-    ''' <summary>Clicks a menu item, toolbar button or button; returns the messages it showed.</summary>
-    Private Function Click(item As Object) As String()
+    ''' <summary>Runs what a user does; returns the messages (or other modal forms) it showed.</summary>
+    Private Function Run(act As Action) As String()
         boxes.Clear()
         closer.Start()
         Try
-            item.PerformClick()
+            act()
             Application.DoEvents()
         Finally
             closer.Stop()
         End Try
         Return boxes.ToArray()
+    End Function
+
+    ''' <summary>Clicks a menu item, toolbar button or button.</summary>
+    Private Function Click(item As Object) As String()
+        Return Run(Sub() item.PerformClick())
     End Function
 
     ''' <summary>Closes the open screens of type T, then opens one anew from the toolbar.</summary>
@@ -56,14 +64,19 @@ Public Class ScreensTests
 
     ''' <summary>Configure > Unit of Measurement: chooses the system and clicks APPLY.</summary>
     Private Function ApplyUnits(system As String) As String()
+        Dim applied = False
         onDialog = Sub(f)
                        Dim u = TryCast(f, frmUnits)
-                       If u Is Nothing Then Return
-                       onDialog = Nothing
+                       If u Is Nothing OrElse applied Then Return
+                       applied = True
                        u.cmbPSelection.SelectedItem = system
                        u.BeginInvoke(New MethodInvoker(AddressOf u.btnOK.PerformClick))
                    End Sub
-        Return Click(MainWindow().tsmiUSystems)
+        Try
+            Return Click(MainWindow().tsmiUSystems)
+        Finally
+            onDialog = Nothing
+        End Try
     End Function
 
     Private Shared Function DbUnits() As String
@@ -97,7 +110,9 @@ Public Class ScreensTests
     <Fact>
     Public Sub ToolbarAndMenusOpenTheirScreensAndMessages()
         Dim mdi = MainWindow()
-        For Each item In New ToolStripItem() {mdi.tsbUserData, mdi.tsbS54, mdi.tsbS5X, mdi.tsbDecode, mdi.tsmiConfigurator, mdi.tsmiVASizing, mdi.ToolStripMenuItem4}
+        Click(mdi.tsmiConfigurator)
+        Assert.IsType(Of frmConfigurator)(mdi.ActiveMdiChild)
+        For Each item In New ToolStripItem() {mdi.tsbUserData, mdi.tsbS54, mdi.tsbS5X, mdi.tsbDecode, mdi.tsmiVASizing, mdi.ToolStripMenuItem4}
             Assert.Empty(Click(item))
             mdi.ActiveMdiChild.Close()
             Assert.Empty(Click(item))
@@ -129,6 +144,13 @@ Public Class ScreensTests
             Click(mdi.tsmiVASizing)
             Dim sizing = frmValveActuatorSizing.Instance
             Assert.Equal({"bar", "Nm", "mm"}, {sizing.DPunit.Text, sizing.TUnit1.Text, sizing.lbSizeUnit.Text})
+            Assert.Empty(Run(Sub()
+                                 sizing.cmbProductBrand.SelectedItem = "Acme"
+                                 sizing.cmbValveModel.SelectedItem = "BV100"
+                                 sizing.cmbVSize.SelectedItem = "100"
+                                 sizing.CmbDP.SelectedItem = "10.34"
+                             End Sub))
+            Assert.Equal({"68", "34", "68", "339"}, {sizing.txtBreakIn.Text, sizing.txtRun1.Text, sizing.txtSeating.Text, sizing.txtM.Text})
         Finally
             ApplyUnits("Imperial")
             Click(mdi.tsmiVASizing)
@@ -200,6 +222,39 @@ Public Class ScreensTests
             vt.Close()
         Finally
             SPressUnit = strPrUnit
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("Imperial", "4", "80", "100", "330", "80", "29")>
+    <InlineData("Metric", "100", 5.5, "7", "5.41", "5.5", "101.68")>
+    Public Sub VolumeTankAfterS98SizingTakesTheActuatorVolume(system As String, size As String, supply As Object, line As String, volume As String, act As String, tank As String)
+        Dim mdi = MainWindow()
+        Try
+            If system = "Metric" Then ApplyUnits(system) : Click(mdi.tsmiVASizing)
+            Dim s = Sizing()
+            Assert.Empty(Run(Sub()
+                                 s.cmbProductBrand.SelectedItem = "Largo"
+                                 s.cmbVSize.SelectedIndex = 0
+                                 s.cmbVSize.SelectedItem = size
+                                 s.CmbDP.SelectedIndex = 0
+                                 Check(s, "rbS981", "rbtnSR", "rbtnClock")
+                                 s.txtSupplyPressure.SelectedIndex = 0
+                                 s.txtSupplyPressure.SelectedItem = supply
+                                 s.SelectAct.PerformClick()
+                             End Sub))
+            Assert.Equal("12E2-02-SR1", s.LabSelectedModel.Text)
+            ActuatorSizing.My.MyProject.Forms.frmVolumeTank.Close()
+            Assert.Empty(Click(mdi.ToolStripButton1))
+            Dim vt = ActuatorSizing.My.MyProject.Forms.frmVolumeTank
+            Assert.Equal({volume, act, "True"}, {vt.txt_ActVolume.Text, vt.txtActSupply.Text, CStr(vt.txt_ActVolume.ReadOnly)})
+            vt.txt_SupplyPressureTank.Text = line
+            vt.txtNoofStrokes.Text = "3"
+            Assert.Empty(Click(vt.btCalculate))
+            Assert.Equal(tank, vt.txtMinTankSize.Text)
+            vt.Close()
+        Finally
+            If system = "Metric" Then ApplyUnits("Imperial")
         End Try
     End Sub
 
