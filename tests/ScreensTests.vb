@@ -112,13 +112,14 @@ Public Class ScreensTests
         Dim mdi = MainWindow()
         Click(mdi.tsmiConfigurator)
         Assert.IsType(Of frmConfigurator)(mdi.ActiveMdiChild)
-        For Each item In New ToolStripItem() {mdi.tsbUserData, mdi.tsbS54, mdi.tsbS5X, mdi.tsbDecode, mdi.tsmiVASizing, mdi.ToolStripMenuItem4}
-            Assert.Empty(Click(item))
+        For Each opens In {(mdi.tsbUserData, GetType(frmUserData)), (mdi.tsbS54, GetType(frmS54Size)), (mdi.tsbS5X, GetType(frmS5XSensor)),
+                           (mdi.tsbDecode, GetType(frmDecodepartno)), (mdi.tsmiVASizing, GetType(frmValveActuatorSizing)), (mdi.ToolStripMenuItem4, GetType(frmValveActuatorSizing))}
+            Assert.Empty(Click(opens.Item1))
             mdi.ActiveMdiChild.Close()
-            Assert.Empty(Click(item))
+            Assert.Empty(Click(opens.Item1))
+            Assert.IsType(opens.Item2, mdi.ActiveMdiChild)
             Assert.True(mdi.ActiveMdiChild.Visible)
         Next
-        Assert.IsType(Of frmValveActuatorSizing)(mdi.ActiveMdiChild)
         For Each item In New ToolStripItem() {mdi.ToolStripButton1, mdi.FailSafeTankSizingToolStripMenuItem}
             ActuatorSizing.My.MyProject.Forms.frmVolumeTank.Close()
             Assert.Empty(Click(item))
