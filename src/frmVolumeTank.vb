@@ -77,7 +77,8 @@ Public Class frmVolumeTank
 
 
         ' Uses ltConvertion, the database volume kept before the display box was overwritten, not
-        ' the number now shown in the box.
+        ' the number now shown in the box. Standalone, it is the typed litres in cubic inches.
+        If Not txt_ActVolume.ReadOnly Then ltConvertion = pActVolume * 231 / 3.7854
         dReqVolumeLt = (iNoofStrks * ltConvertion) / ((((ltSupplyPressureTank + 14.7) / (ltActSupply + 14.7)) ^ (5 / 7)) - 1)
 
         Dim dTankSize As Double
@@ -219,7 +220,7 @@ Public Class frmVolumeTank
                     ' Keep the raw database volume before the box is replaced with the converted
                     ' display value.
                     ltConvertion = Convert.ToDecimal(txt_ActVolume.Text)
-                    txt_ActVolume.Text = Math.Round(Convert.ToInt32(txt_ActVolume.Text) * 0.2642, 2)
+                    txt_ActVolume.Text = Math.Round(Convert.ToInt32(txt_ActVolume.Text) * 3.7854 / 231, 2)
                 End If
                 txtActSupply.Text = SPBar
 
