@@ -7,42 +7,21 @@ Public Class ConfiguratorTests
     ''' <summary>Runs act while a timer clicks button on each modal box, or closes it; returns their captions.</summary>
     Private Shared Function Answered(ByVal button As String, ByVal act As Action) As List(Of String)
         Dim captions As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then
-                                       captions.Add(f.Text)
-                                       Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
-                                       If b Is Nothing Then f.Close() Else b.PerformClick()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
+        WhileModal(Sub(f)
+                       captions.Add(f.Text)
+                       Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
+                       If b Is Nothing Then f.Close() Else b.PerformClick()
+                   End Sub, act)
         Return captions
     End Function
 
     ''' <summary>Runs act while a timer ticks the orientation box chosen and closes the dialog.</summary>
     Private Shared Sub InOrientations(ByVal choose As Func(Of frmOrientations, CheckBox), ByVal act As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.OfType(Of frmOrientations)().FirstOrDefault()
-                               If f Is Nothing Then Exit Sub
-                               t.Stop()
-                               choose(f).Checked = True
-                               f.Close()
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
+        WhileModal(Sub(f)
+                       If TypeOf f IsNot frmOrientations Then Exit Sub
+                       choose(f).Checked = True
+                       f.Close()
+                   End Sub, act)
     End Sub
 
     ''' <summary>

@@ -47,21 +47,9 @@ Friend Module S98Screen
     ''' </summary>
     Friend Function WithDialog(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action) As Boolean
         Dim seen As Boolean = False
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                     If f.Modal AndAlso f.Visible Then
-                                         If TypeOf f Is T Then seen = True : answer(DirectCast(f, T)) Else f.Close()
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Try
-            act()
-            Application.DoEvents()
-        Finally
-            tmr.Dispose()
-        End Try
+        WhileModal(Sub(f)
+                       If TypeOf f Is T Then seen = True : answer(DirectCast(f, T)) Else f.Close()
+                   End Sub, act)
         Return seen
     End Function
 End Module

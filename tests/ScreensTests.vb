@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Main window, units, User Data, Volume Tank, S54 sensor and S5X monitor, driven from the main
 ''' window's toolbar and menus. While a click runs, a timer closes each message box the program
@@ -8,43 +6,30 @@ Imports System.Reflection
 Public Class ScreensTests
     Implements IDisposable
     Private ReadOnly boxes As New List(Of String)
-    Private ReadOnly closer As New Timer With {.Interval = 50}
     Private onDialog As Action(Of Form)
-
-    Public Sub New()
-        AddHandler closer.Tick, AddressOf CloseBoxes
-    End Sub
 
     ''' <summary>Shows the sizing screen again after each test, as at start.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Click(MainWindow().tsmiVASizing)
-        closer.Dispose()
     End Sub
 
-    Private Sub CloseBoxes(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then
-                boxes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                f.Close()
-            ElseIf f.Modal AndAlso onDialog Is Nothing Then
-                boxes.Add(f.Name)
-                f.Close()
-            ElseIf f.Modal Then
-                onDialog(f)
-            End If
-        Next
+    Private Sub CloseBox(f As Form)
+        Dim text As String = Nothing
+        If IsMessageBox(f, text) Then
+            boxes.Add(text)
+            f.Close()
+        ElseIf onDialog Is Nothing Then
+            boxes.Add(f.Name)
+            f.Close()
+        Else
+            onDialog(f)
+        End If
     End Sub
 
     ''' <summary>Runs what a user does; returns the messages (or other modal forms) it showed.</summary>
     Private Function Run(act As Action) As String()
         boxes.Clear()
-        closer.Start()
-        Try
-            act()
-            Application.DoEvents()
-        Finally
-            closer.Stop()
-        End Try
+        WhileModal(AddressOf CloseBox, act)
         Return boxes.ToArray()
     End Function
 
@@ -182,7 +167,7 @@ Public Class ScreensTests
         Assert.Equal(CInt(saved), dates.Count)
         Assert.True(dates.Count >= 2)
         Assert.Equal(dates.OrderByDescending(Function(d) d), dates)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ud.dgvUserData, {New DataGridViewCellEventArgs(1, 1)})
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ud.dgvUserData, {New DataGridViewCellEventArgs(1, 1)})
         Assert.False(ud.Visible)
         Assert.Same(frmValveActuatorSizing.Instance, mdi.ActiveMdiChild)
         ud.Close()

@@ -11,24 +11,12 @@ Public Class SizingTests
     ''' </summary>
     Private Shared Function Boxes(ByVal act As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick,
-            Sub()
-                For Each box As Form In Application.OpenForms
-                    If box.GetType().Name = "MessageBoxForm" Then
-                        seen.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                        box.AcceptButton.PerformClick()
-                        Exit For
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Try
-            act()
-            Application.DoEvents()
-        Finally
-            timer.Dispose()
-        End Try
+        Dim text As String = Nothing
+        WhileModal(Sub(box)
+                       If Not IsMessageBox(box, text) Then Exit Sub
+                       seen.Add(text)
+                       box.AcceptButton.PerformClick()
+                   End Sub, act)
         Return seen
     End Function
 
