@@ -2,13 +2,17 @@ Partial Public Class frmValveActuatorSizing
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Plots the three torque curves over 0 to 90 degrees of shaft angle. Only the break-in box is
-    ''' checked for blank; the other five boxes must already hold numbers, because CDbl throws on
+    ''' Plots the three torque curves over 0 to 90 degrees of shaft angle. The break-in box is
+    ''' checked for blank; the other five boxes are checked for numbers, because CDbl throws on
     ''' blank or non-numeric text.
     ''' </summary>
     Private Sub DisplayGraph()
         If txtBreakIn.Text = "" Then
             MsgBox("Actuator Torque can't be blank")
+            Exit Sub
+        End If
+        If Not (IsNumeric(txtRun1.Text) AndAlso IsNumeric(txtEnd.Text) AndAlso IsNumeric(txtBreakOut.Text) AndAlso IsNumeric(txtRun2.Text) AndAlso IsNumeric(txtSeating.Text)) Then
+            MsgBox("Actuator Torque values must be numeric")
             Exit Sub
         End If
         PictureBox.Visible = False
@@ -227,7 +231,7 @@ Partial Public Class frmValveActuatorSizing
             Call ClearElsaTo()
             S92Series = "92"
             lblActSeries.Text = "S92/93"
-            ActSeries = "S92/98"
+            ActSeries = "S92/93"
             rbAllSizes.Checked = False
             rbAllSizes.Enabled = False
             rb63.Enabled = True

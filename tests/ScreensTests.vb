@@ -257,6 +257,16 @@ Public Class ScreensTests
         Assert.Equal("", s.txtKit.Text)
     End Sub
 
+    <Fact>
+    Public Sub S54OpensOnTheSeriesChosenOnTheSizingScreen()
+        Try
+            Run(Sub() Check(Sizing(), "rbS981", "rbS921"))
+            Assert.True(Fresh(Of frmS54Size)(MainWindow().tsbS54).rbS92.Checked)
+        Finally
+            Run(Sub() Check(Sizing(), "rbS981"))
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("rb63", "KIT-92-063")>
     <InlineData("rb119", "KIT-92-063")>
