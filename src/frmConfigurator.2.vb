@@ -251,16 +251,21 @@ Partial Public Class frmConfigurator
         End Try
     End Sub
 
+    Friend populatedActuator As String = String.Empty
+
     ''' <summary>
-    ''' Runs every time the form gets focus. With an actuator selected, the kit choices and port
-    ''' texts are cleared and all lists are rebuilt on each activation.
+    ''' Runs every time the form gets focus. When the selected actuator differs from the one the
+    ''' form was last filled for, or a new S98 selection has cleared that record, the kit choices
+    ''' and port texts are cleared and all lists are rebuilt.
     ''' </summary>
     Private Sub frmConfigurator_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
+        If (SelectedActuator <> "" AndAlso SelectedActuator = populatedActuator) Then Exit Sub
         gbElsaTo.Visible = False
         ' With no actuator selected, the valve groups are hidden, export is off and the drive
         ' combos are enabled for a fresh choice.
         If (SelectedActuator <> "") Then
+            populatedActuator = SelectedActuator
             gbElsaTo.Visible = False
             cb_Kit.Checked = False
             rb_RepairKit.Checked = False
@@ -318,6 +323,7 @@ Partial Public Class frmConfigurator
                 txtDP.Enabled = False
             End If
         Else
+            populatedActuator = String.Empty
             GroupBox1.Visible = False : gbValveInfo.Visible = False : GroupBox5.Visible = False : gbxValveTorque2.Visible = False : grbActuatorTorque.Visible = False : GroupBox4.Visible = False
             SetValveDataVisibility(False)
             ExportToExcel.Enabled = False

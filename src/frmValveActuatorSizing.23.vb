@@ -238,6 +238,7 @@ Partial Public Class frmValveActuatorSizing
             frmConfigurator.clsPropertyInstance.SymmetricYoke = SelectedYoke.ToString()
             frmConfigurator.clsPropertyInstance.ActSizeModel = LabSelectedModel.Text.Trim
             frmConfigurator.lblUserDataID.Text = String.Empty
+            frmConfigurator.populatedActuator = String.Empty
             sTextChange = "SelectedActSize"
             ' For S98 the size filter returns to all sizes, and the individual size buttons are
             ' disabled.
