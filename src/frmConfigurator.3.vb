@@ -132,7 +132,7 @@ Partial Public Class frmConfigurator
             Query += "  and OptText4 <> '' ) order by OrderNo"
             ds = FillData(Query, conValve)
             AddItemToCombo(cmbBoreSize, ds.Tables(0), "NoBlank")
-            cmbTempTrim.SelectedItem = "Standard"
+            cmbBoreSize.SelectedIndex = 0
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & ex.StackTrace, "Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
