@@ -227,13 +227,13 @@ Partial Public Class frmConfigurator
         ' A size with no unit is treated as inches. Val reads the leading number, e.g. "2 inch"
         ' gives 2.
         If txtVSize.Text.Trim.IndexOf("inch") > -1 Then
-            queryString = queryString & " Val_Size_inch= '" & dVal.ToString & "'"
+            queryString = queryString & " Val_Size_inch= '" & dVal.ToString(CultureInfo.InvariantCulture) & "'"
 
         ElseIf txtVSize.Text.Trim.IndexOf("mm") > -1 Then
-            queryString = queryString & "  Val_Size_mm= '" & dVal.ToString & "'"
+            queryString = queryString & "  Val_Size_mm= '" & dVal.ToString(CultureInfo.InvariantCulture) & "'"
 
         Else
-            queryString = queryString & " Val_Size_inch= '" & dVal.ToString & "'"
+            queryString = queryString & " Val_Size_inch= '" & dVal.ToString(CultureInfo.InvariantCulture) & "'"
         End If
 
         Dim sSeries As String
@@ -486,7 +486,7 @@ RWE:
                 End If
 
                 If TxtStemdia.Text.Trim <> String.Empty Then
-                    If CDbl(Convert.ToDecimal(TxtStemdia.Text.Trim)) = CDbl(MountingBase1.ToString) Or CDbl(Convert.ToDecimal(TxtStemdia.Text.Trim)) = CDbl(MountingBase2.ToString) Then
+                    If Val(TxtStemdia.Text.Trim) = CDbl(MountingBase1.ToString) Or Val(TxtStemdia.Text.Trim) = CDbl(MountingBase2.ToString) Then
                         If AMBCount > 0 Then
                             If txtAMtgBase.Text = dt3.Tables(0).Rows(0).Item(0).ToString Or txtAMtgBase.Text = dt3.Tables(0).Rows(0).Item(1).ToString Then
                                 LabMountingKit.Text = "Insert Required"
