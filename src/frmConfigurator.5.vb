@@ -72,7 +72,7 @@ Partial Public Class frmConfigurator
         If eActType = "SR" And eFSdir = "CW" Then
             strTor = "SC"
         ElseIf eActType = "SR" And eFSdir = "CCW" Then
-            strTor = "SOLabModelCode"
+            strTor = "SO"
         ElseIf eActType = "DA" Then
             strTor = "DA"
         ElseIf eActType = "DD" Then
