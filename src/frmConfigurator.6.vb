@@ -148,7 +148,8 @@ Partial Public Class frmConfigurator
 
 
         ' "Data Required" in red appears only when mounting base and stem diameter are both blank.
-        ' Otherwise both cells take the trimmed entries, replacing what was written above.
+        ' Otherwise the mounting base takes the trimmed entry, and the stem diameter does too when
+        ' no unit is selected, replacing what was written above.
         If String.IsNullOrEmpty(txtVMtgBase.Text.Trim) And String.IsNullOrEmpty(TxtStemdia.Text.Trim) Then
             sheet.Cells(row + 6, Col + 1) = "Data Required"
             sheet.Cells(row + 6, Col + 1).font.color = ColorTranslator.ToOle(Color.Red)
@@ -156,7 +157,9 @@ Partial Public Class frmConfigurator
             sheet.Cells(row + 7, Col + 1).font.color = ColorTranslator.ToOle(Color.Red)
         Else
             sheet.Cells(row + 6, Col + 1) = txtVMtgBase.Text.Trim
-            sheet.Cells(row + 7, Col + 1) = TxtStemdia.Text.Trim
+            If rbStemInch.Checked = False And rbStemMetric.Checked = False Then
+                sheet.Cells(row + 7, Col + 1) = TxtStemdia.Text.Trim
+            End If
 
 
         End If
@@ -174,8 +177,8 @@ Partial Public Class frmConfigurator
                 sheet.Cells(27, 10) = txtSeatingPr.Text
                 sheet.Cells(27, 11) = LabPU2.Text
             ElseIf cmbAction.Text = "Spring Return, Fail Open (FCCW)" Then
-                sheet.Cells(27, 8) = "Regulate Supply Pressure "
-                sheet.Cells(27, 9) = ""
+                sheet.Cells(26, 8) = "Regulate Supply Pressure "
+                sheet.Cells(26, 9) = ""
                 sheet.Cells(27, 9) = ""
                 sheet.Cells(26, 10) = txtSupplyPressure.Text
                 sheet.Cells(26, 11) = LabPU1.Text
@@ -383,11 +386,15 @@ Partial Public Class frmConfigurator
         Else
             Select Case MsgBox("S54 Or S5x Part Nos are Not selected, Do you want Continue?", MsgBoxStyle.YesNoCancel, "S54 Sensor Or S5x Valve Moniter Status")
                 Case vbCancel
+                    cwbbook.Close(SaveChanges:=False)
+                    Excelapp.Quit()
                     Exit Sub
                 Case vbYes
 
 
                 Case vbNo
+                    cwbbook.Close(SaveChanges:=False)
+                    Excelapp.Quit()
                     Exit Sub
             End Select
 

@@ -31,13 +31,18 @@ Public Class ExcelApplication
             End If
         End Set
     End Property
+
+    ' Closes every workbook still open; a closed book is never written out.
+    Public Sub Quit()
+        books.Opened.Clear()
+    End Sub
 End Class
 
 Public Class ExcelWorkbooks
     Friend ReadOnly Opened As New List(Of ExcelWorkbook)
 
     Public Function Add(Optional ByVal Template As Object = Nothing) As Object
-        Dim book As New ExcelWorkbook
+        Dim book As New ExcelWorkbook With {.Owner = Me}
         Opened.Add(book)
         Return book
     End Function
@@ -45,6 +50,11 @@ End Class
 
 Public Class ExcelWorkbook
     Friend ReadOnly Sheet As New ExcelWorksheet
+    Friend Owner As ExcelWorkbooks
+
+    Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
+        Owner.Opened.Remove(Me)
+    End Sub
 
     Public ReadOnly Property ActiveSheet As Object
         Get
