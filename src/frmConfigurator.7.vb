@@ -91,7 +91,8 @@ Partial Public Class frmConfigurator
                             ' J reads the Jack_Screw_Direct_Drive column, G the
                             ' Jack_Screw_Bevel_Gear_Drive column and H the Hydraulic_Override
                             ' column. Any other code writes no OVR row.
-                            If LabOvrRd.Text.Trim = "J" Then
+                            If dsSR_OverrideKit.Tables(0).Rows.Count = 0 Then
+                            ElseIf LabOvrRd.Text.Trim = "J" Then
                                 ' An NA or Contact Factory entry is still shown in the part-number
                                 ' cell but gets no quantity, so it does not read as an orderable
                                 ' item.
@@ -189,7 +190,8 @@ Partial Public Class frmConfigurator
 
                             dsSR_OverrideKit = FillData(strSql, conValve)
 
-                            If LabOvrRd.Text.Trim = "J" Then
+                            If dsSR_OverrideKit.Tables(0).Rows.Count = 0 Then
+                            ElseIf LabOvrRd.Text.Trim = "J" Then
                                 ' As with seal kits, NA or Contact Factory is shown without a
                                 ' quantity.
                                 If dsSR_OverrideKit.Tables(0).Rows(0).Item("Jack_Screw_Direct_Drive_SR").ToString().Trim() = "NA" Or dsSR_OverrideKit.Tables(0).Rows(0).Item("Jack_Screw_Direct_Drive_SR").ToString().Trim() = "Contact Factory" Then
