@@ -43,7 +43,7 @@ Public Class frmDecodepartno
         ' Must come after the size lookup, because the bore row is found by the displayed actuator
         ' size. The digit 1, 2 or 3 picks OptText1, OptText2 or OptText3; any other digit leaves
         ' the bore blank.
-        If CInt(parPartNo.Substring(3, 1)) = 1 Then
+        If parPartNo.Substring(3, 1) = "1" Then
             ' The size text comes from the database, so its quotes are doubled before it goes into
             ' the query.
             strquery = "Select OptText1 from ActBoreNew where Act_Size ='" & lblActsize.Text.ToString.Replace("'", "''") & "'"
@@ -54,7 +54,7 @@ Public Class frmDecodepartno
                 lblBoresize.Text = ds.Tables(0).Rows(0)("OptText1").ToString & " Inch"
             End If
             ds = Nothing
-        ElseIf CInt(parPartNo.Substring(3, 1)) = 2 Then
+        ElseIf parPartNo.Substring(3, 1) = "2" Then
             strquery = "Select OptText2 from ActBoreNew where Act_Size ='" & lblActsize.Text.ToString.Replace("'", "''") & "'"
             ds = FillData(strquery, conValve)
             If ds.Tables(0).Rows.Count = 0 Then
@@ -63,7 +63,7 @@ Public Class frmDecodepartno
                 lblBoresize.Text = ds.Tables(0).Rows(0)("OptText2").ToString & " Inch"
             End If
             ds = Nothing
-        ElseIf CInt(parPartNo.Substring(3, 1)) = 3 Then
+        ElseIf parPartNo.Substring(3, 1) = "3" Then
             strquery = "Select OptText3 from ActBoreNew where Act_Size ='" & lblActsize.Text.ToString.Replace("'", "''") & "'"
             ds = FillData(strquery, conValve)
             If ds.Tables(0).Rows.Count = 0 Then
