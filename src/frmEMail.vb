@@ -41,12 +41,12 @@ Public Class frmEMail
     ''' </summary>
     Private Function SMail() As Double
         Try
-            Dim _SmtpClient As New SmtpClient
-            Dim _MailMessage As New MailMessage
+            Using _SmtpClient As New SmtpClient
+            Using _MailMessage As New MailMessage
 
             Dim mysmtpHost As String = "smtp.office365.com"
             Dim mysmtpPort As Integer = 587
-            Dim myMailClient As New SmtpClient(mysmtpHost, mysmtpPort)
+            Using myMailClient As New SmtpClient(mysmtpHost, mysmtpPort)
             Dim mysmtpEmail As String = "sizing.mailer@company.example"
             Dim mysmtpPassword As String = "<SMTP_PASSWORD>"
             Dim smtpCredential As New NetworkCredential(mysmtpEmail, mysmtpPassword)
@@ -58,7 +58,7 @@ Public Class frmEMail
             ' credentials that line selects.
             myMailClient.Credentials = smtpCredential
 
-            Dim objEMailMsg As New MailMessage()
+            Using objEMailMsg As New MailMessage()
             objEMailMsg.From = New MailAddress("sizing.requests@company.example")
             objEMailMsg.To.Add(txtFrom.Text.ToString)
             objEMailMsg.Subject = txtSubject.Text.ToString
@@ -67,6 +67,10 @@ Public Class frmEMail
             objEMailMsg.Body = emailMsg
 
             myMailClient.Send(objEMailMsg)
+            End Using
+            End Using
+            End Using
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -96,12 +100,16 @@ Public Class frmEMail
                 If mylabel > 5242880 Then
                     MsgBox("EMail cannot send File Size is more than 5 MB ")
                     strAttah = ""
+                    lblattach.Text = ""
                     Exit Sub
                 End If
 
             Catch x As Exception
-                ' When reading fails, strAttah keeps its earlier value.
+                ' When reading fails, strAttah and the label are cleared.
                 Me.Text = "Error"
+                strAttah = ""
+                lblattach.Text = ""
+                MsgBox(x.Message)
             End Try
         End If
     End Sub
