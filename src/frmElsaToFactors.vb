@@ -198,9 +198,9 @@ Public Class frmElsaToFactors
             If dsData.Tables(0).Rows.Count > 0 Then
 
                 If strTrqUnit = "Nm" Then
-                    MCUFactor = Math.Round(Convert.ToDecimal(dsData.Tables(0).Rows(0).Item("factor").ToString) * 0.1129848, 2)
+                    MCUFactor = Math.Round(Convert.ToDecimal(cmbMCU.SelectedValue.ToString) * 0.1129848, 2)
                 Else
-                    MCUFactor = Convert.ToDecimal(dsData.Tables(0).Rows(0).Item("factor").ToString)
+                    MCUFactor = Convert.ToDecimal(cmbMCU.SelectedValue.ToString)
                 End If
 
 

@@ -101,21 +101,24 @@ Public Class S98Tests
         Assert.Equal("Spring Torque", s.Chart1.Series("Series2").LegendText)
     End Sub
 
-    <Fact>
-    Public Sub ElsaToPressureOpensFactorsDialogAndShowsFactoredTorques()
+    ' 400 Nm = 3540 Lb-in, times the Plug factors 1 and 0.8, plus the chosen MCU entry's factor;
+    ' then times 1.35.
+    <Theory>
+    <InlineData(1, "20", "3560", "2852", "4806.00", "3850.20")>
+    <InlineData(2, "30", "3570", "2862", "4819.50", "3863.70")>
+    Public Sub ElsaToPressureOpensFactorsDialogAndShowsFactoredTorques(ByVal mcu As Integer, ByVal factor As String, ByVal breakIn As String, ByVal seating As String, ByVal open As String, ByVal close As String)
         Dim s = Sizing()
         Try
             Assert.True(WithDialog(Of frmElsaToFactors)(Sub(f)
                                                             f.cmbApplication.SelectedIndex = 1
                                                             f.cmbFrequency.SelectedIndex = 1
-                                                            f.cmbMCU.SelectedIndex = 1
+                                                            f.cmbMCU.SelectedIndex = mcu
                                                             f.btSubmit.PerformClick()
                                                         End Sub, Sub() ChooseValve("ElsaTo")))
-            Assert.Equal({"1.25", "0.1", "20", "1.35"}, {s.txtAppFactor.Text, s.txtFrqFactor.Text, s.txtMCUFactor.Text, s.cmbSFactor.Text})
-            ' 400 Nm = 3540 Lb-in, times the Plug factors 1 and 0.8, plus MCU 20; then times 1.35.
-            Assert.Equal({"3560", "2852"}, {s.txtBreakIn.Text, s.txtSeating.Text})
+            Assert.Equal({"1.25", "0.1", factor, "1.35"}, {s.txtAppFactor.Text, s.txtFrqFactor.Text, s.txtMCUFactor.Text, s.cmbSFactor.Text})
+            Assert.Equal({breakIn, seating}, {s.txtBreakIn.Text, s.txtSeating.Text})
             Dim part = ActuatorSizing.My.MyProject.Forms.frmConfigurator
-            Assert.Equal({"4806.00", "3850.20"}, {part.txtFBOpen1.Text, part.txtFBEndClose1.Text})
+            Assert.Equal({open, close}, {part.txtFBOpen1.Text, part.txtFBEndClose1.Text})
         Finally
             s.cmbProductBrand.SelectedIndex = 0
         End Try

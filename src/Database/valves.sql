@@ -522,6 +522,7 @@ INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Clean
 INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Slurry', 1.5, 'Application Factor', 2);
 INSERT INTO elsatofactors (media, factor, factor_type, SortOrder) VALUES ('Daily', 0.1, 'Frequency', 1);
 INSERT INTO elsatofactors (media, factor, factor_type, SortOrder, ValveSize_inch, ValveSize_mm, valvemodel) VALUES ('MCU 4', 20, 'MCU', 1, '4', '100', 'E2');
+INSERT INTO elsatofactors (media, factor, factor_type, SortOrder, ValveSize_inch, ValveSize_mm, valvemodel) VALUES ('MCU 6', 30, 'MCU', 2, '4', '100', 'E2');
 
 
 
