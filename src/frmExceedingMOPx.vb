@@ -3,7 +3,7 @@ Public Class frmExceedingMOPx
     Public Sub BtnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSubmit.Click
 
         MOP_ReSize = False
-        If RbtnReSize.Checked = True Or RbtnReducePr.Checked = True Then
+        If RbtnReSize.Checked = True Then
             MOP_ReSize = True
         Else
             MOP_ReSize = False

@@ -70,19 +70,20 @@ Public Class S98Tests
         Assert.Equal("82.3", part.txtMOP.Text)
     End Sub
 
+    ' Re-size steps one torque module up; reduce writes the MOP into the supply and sizes nothing.
     <Theory>
-    <InlineData(True, "82.3")>
-    <InlineData(False, "100")>
-    Public Sub SupplyAboveMopAnswerResizesOneTorqueModuleUp(ByVal reduce As Boolean, ByVal supply As String)
+    <InlineData(True, "82.3", "Exceeding MOP", "MOP  82.3    psig")>
+    <InlineData(False, "100", "18E2-01-SR1", "MOP  108.5    psig")>
+    Public Sub SupplyAboveMopAnswerResizesOrReducesSupply(ByVal reduce As Boolean, ByVal supply As String, ByVal model As String, ByVal mop As String)
         Assert.True(SelectS98(False, False, "100", Sub(f)
                                                         If reduce Then f.RbtnReducePr.Checked = True Else f.RbtnReSize.Checked = True
                                                         f.BtnSubmit.PerformClick()
                                                     End Sub))
         Dim s = Sizing()
         Assert.Equal(supply, s.txtSupplyPressure.Text)
-        Assert.Equal("18E2-01-SR1", s.LabSelectedModel.Text)
-        Assert.Equal("MOP  108.5    psig", s.LabMOP.Text)
-        Assert.True(s.gbAllowSize.Visible) ' no dropdownoptions row for 18E2
+        Assert.Equal(model, s.LabSelectedModel.Text)
+        Assert.Equal(mop, s.LabMOP.Text)
+        If Not reduce Then Assert.True(s.gbAllowSize.Visible) ' no dropdownoptions row for 18E2
     End Sub
 
     <Fact>
