@@ -47,9 +47,9 @@ Public Class frmMDIAutoSize
     ''' </summary>
     Dim exe_path As String = System.IO.Path.GetDirectoryName(System.Windows.Forms.Application.ExecutablePath)
     ''' <summary>
-    ''' Replaces the whole access list of valves.mdb with one rule giving Everyone Modify.
-    ''' SetAccessRuleProtection(True, False) blocks inheritance and drops the inherited rules, so
-    ''' afterwards that rule is the only one on the file.
+    ''' Adds one rule to the access list of valves.mdb giving Everyone Modify.
+    ''' SetAccessRuleProtection(False, True) keeps inheritance on, so the existing rules stay on
+    ''' the file alongside the new one.
     ''' </summary>
     Private Sub GetFileAccess()
 
@@ -57,9 +57,9 @@ Public Class frmMDIAutoSize
         Dim fi As New FileInfo(exe_path & "\Database\valves.mdb")
         Dim account As String = "Everyone"
 
-        acl = New FileSecurity()
+        acl = fi.GetAccessControl()
         acl.AddAccessRule(New FileSystemAccessRule(account, FileSystemRights.Modify, InheritanceFlags.None, PropagationFlags.None, AccessControlType.Allow))
-        acl.SetAccessRuleProtection(True, False)
+        acl.SetAccessRuleProtection(False, True)
         fi.SetAccessControl(acl)
     End Sub
     Private Sub GetUserPasswordData()
@@ -227,7 +227,6 @@ Public Class frmMDIAutoSize
 
     Private Sub frmMDIAutoSize_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim m_connectionString As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;" & "Data Source= " & exe_path & "\Database\valves.mdb;" & "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim conValve As New OleDbConnection(m_connectionString)
         If conValve.State = ConnectionState.Open Then
 
             conValve.Close()
