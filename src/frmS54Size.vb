@@ -240,9 +240,9 @@ Public Class frmS54Size
         If SizeDS.Tables.Count > 0 And SizeDS.Tables(0).Rows.Count > 0 Then
             If S54Size <> Nothing And S54Size <> "" Then
                 If S54Size.Trim <> "All Sizes" Then
-                    ' The range scan runs only when the size query returns more than one row.
-                    ' Otherwise asize stays empty and the lookup below clears the results.
-                    If SizeDS.Tables(0).Rows.Count > 1 Then
+                    ' The range scan runs over every row the size query returns. If no row covers
+                    ' the chosen size, asize stays empty and the lookup below clears the results.
+                    If SizeDS.Tables(0).Rows.Count > 0 Then
                         For i As Integer = 0 To SizeDS.Tables(0).Rows.Count - 1
                             Dim s = SizeDS.Tables(0).Rows(i)("Sizes").ToString.Trim
                             Dim ws = Strings.Split(s, "-")
@@ -371,6 +371,7 @@ Public Class frmS54Size
         rbFixed.Checked = False
         rbAdjustabile.Checked = False
         rbHV.Checked = False
+        rbAssembly.Checked = False
         rbPNP.Checked = False
         rbDC.Checked = False
         rbIS.Checked = False
@@ -599,6 +600,8 @@ Public Class frmS54Size
         If rb255.Checked = True Then
             S54Size = rb255.Text
             Clear()
+        ElseIf S54Size = rb255.Text Then
+            S54Size = ""
         End If
     End Sub
 
@@ -608,6 +611,8 @@ Public Class frmS54Size
             ' a number.
             S54Size = rbAllSizes.Text
             Clear()
+        ElseIf S54Size = rbAllSizes.Text Then
+            S54Size = ""
         End If
 
     End Sub
