@@ -162,14 +162,22 @@ Public Class frmS5XSensor
 
     'To access salection of TT
     Private Sub rbImperial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbImperial.CheckedChanged
-        TT = "0"
+        If rbImperial.Checked = True Then
+            TT = "0"
+        ElseIf rbMetric.Checked = False Then
+            TT = String.Empty
+        End If
         PartNo()
         BracketType()
         GetStdPartNo()
     End Sub
 
     Private Sub rbMetric_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMetric.CheckedChanged
-        TT = "5"
+        If rbMetric.Checked = True Then
+            TT = "5"
+        ElseIf rbImperial.Checked = False Then
+            TT = String.Empty
+        End If
         PartNo()
         BracketType()
         GetStdPartNo()
@@ -342,7 +350,7 @@ Public Class frmS5XSensor
 
         ' Position 1 holds the housing code. Letters are upper-cased so a lower-case entry decodes
         ' the same way.
-        Dim Decode As String = UCase(txtPartNo.Text.Substring(1, 1))
+        Dim Decode As String = UCase(txtPartNo.Text.Trim.Substring(1, 1))
         If Decode = "A" Then
             lblHS.Text = "Type 4, 4X, IP66/67, Max 2 Switches"
         ElseIf Decode = "B" Then
@@ -353,7 +361,7 @@ Public Class frmS5XSensor
 
         ' Position 5 holds the thread code. 0 is Imperial and 5 is Metric, matching rbImperial and
         ' rbMetric.
-        Dim Decode1 As String = txtPartNo.Text.Substring(5, 1)
+        Dim Decode1 As String = txtPartNo.Text.Trim.Substring(5, 1)
         If Decode1 = "0" Then
             lblTT.Text = "Imperial"
         ElseIf Decode1 = "5" Then
@@ -364,7 +372,7 @@ Public Class frmS5XSensor
 
         ' Position 10 holds the switch option letter. These letters must match those set by the
         ' rbSO handlers. K comes from rbSOJ.
-        Dim Decode5 As String = UCase(txtPartNo.Text.Substring(10, 1))
+        Dim Decode5 As String = UCase(txtPartNo.Text.Trim.Substring(10, 1))
         If Decode5 = "A" Then
             lblSO.Text = "SPDT Mechanical Switch"
         ElseIf Decode5 = "B" Then
@@ -391,7 +399,7 @@ Public Class frmS5XSensor
 
         ' Position 11 holds the switch count code. 5 and 6 stand for auxiliary arrangements, not
         ' five or six switches.
-        Dim Decode3 As String = txtPartNo.Text.Substring(11, 1)
+        Dim Decode3 As String = txtPartNo.Text.Trim.Substring(11, 1)
         If Decode3 = "2" Then
             lblSC.Text = "2 Switches"
         ElseIf Decode3 = "3" Then
@@ -407,7 +415,7 @@ Public Class frmS5XSensor
         End If
 
         ' Positions 12 to 14 hold the body material. Only 536 is known here.
-        Dim Decode4 As String = txtPartNo.Text.Substring(12, 3)
+        Dim Decode4 As String = txtPartNo.Text.Trim.Substring(12, 3)
         If Decode4 = "536" Then
             lblBM.Text = "Polyester-coated Die Cast Aluminum"
         Else
@@ -484,6 +492,7 @@ Public Class frmS5XSensor
             rbSOB.Visible = False
             rbSOB.Checked = False
             rbSOJ.Visible = True
+            rbSOJ.Checked = False
             rbSOS.Visible = False
             rbSOS.Checked = False
         ElseIf rbMechanical.Checked = True And rbHSB.Checked = True Then
@@ -587,6 +596,9 @@ Public Class frmS5XSensor
                     ' size 119 matches a row with Min 93 and Max 128.
                     strMSeries = strMSeries & "' AND ltrim(rtrim(Min)) <=" & _
                         lblActSize.Text.ToString & " AND ltrim(rtrim(Max)) >= " & lblActSize.Text.ToString
+                Else
+                    ' No size is set, so no lookup is made.
+                    Exit Sub
                 End If
             End If
             If rbImperial.Checked Then
@@ -688,7 +700,7 @@ Public Class frmS5XSensor
             rb255.Checked = False
             rbAllSizes.Enabled = True
 
-        ElseIf rbAdjustable.Enabled = True And rbS92.Checked = True Then
+        ElseIf rbAdjustable.Checked = True And rbS92.Checked = True Then
             ' The adjustable sizes depend on whether the monitor thread units agree with
             ' strPSelection. Other combinations leave the enabled sizes as they were.
             If rbImperial.Checked = True And strPSelection = "Imperial" Then
@@ -795,6 +807,7 @@ Public Class frmS5XSensor
     End Sub
 
     Private Sub rbS92_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbS92.CheckedChanged
+        If rbS92.Checked = False Then Exit Sub
         ' Clear runs first so that units, bracket and monitor series are chosen again for the new
         ' series. Checking 63 raises its handler only if it was not already checked.
         Clear()
