@@ -7,7 +7,7 @@ Public Class frmUserData
 
     Public Shared ReadOnly Property Instance As frmUserData
         Get
-            If (formInstance Is Nothing) Then
+            If (formInstance Is Nothing) OrElse formInstance.IsDisposed Then
                 formInstance = New frmUserData()
             End If
             Return formInstance
@@ -47,7 +47,7 @@ Public Class frmUserData
 
 
     Private Sub dgvUserData_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvUserData.CellClick
-        If dgvUserData.Rows.Count >= 0 Then
+        If e.RowIndex >= 0 Then
             Dim rowI = e.RowIndex
             Dim ProductBrand As String
             Dim ValveSeries As String
@@ -58,7 +58,7 @@ Public Class frmUserData
             Dim Filter1 As String
             Dim Filter2 As String
             Dim SeriesType As String
-            If rowI > 0 Then
+            If rowI >= 0 Then
                 ProductBrand = dgvUserData.Rows(rowI).Cells("ProdBrand").Value.ToString.Trim
                 SeriesType = dgvUserData.Rows(rowI).Cells("SeriesType").Value.ToString.Trim
                 ValveSeries = dgvUserData.Rows(rowI).Cells("ValveSeries").Value.ToString.Trim
