@@ -73,7 +73,7 @@ Public Class frmUserDefined
         For i = 15 To dgvUDefined.Columns.Count - 1
             dgvUDefined.Columns(i).Visible = False
         Next
-        If rowindexselected >= dgvUDefined.Rows.Count - 1 Then
+        If rowindexselected <= dgvUDefined.Rows.Count - 1 Then
             For i = 0 To dgvUDefined.Rows.Count - 1
                 If i = rowindexselected Then
                     Me.dgvUDefined.Rows(i).Selected = True
