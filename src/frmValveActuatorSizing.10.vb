@@ -26,17 +26,20 @@ Partial Public Class frmValveActuatorSizing
                 Dim i As Integer
                 Dim ilowerPoint, ihigherPoint As Integer
                 ' The items must be in ascending order. The higher point is the first listed
-                ' pressure strictly above the entered one, and the lower point is the item just
-                ' before it.
+                ' pressure strictly above the entered one (or the last item if none is), and the
+                ' lower point is the item just before it (or the first item if there is none).
                 For i = 0 To CmbDP.Items.Count - 1
                     If Val(CmbDP.Text) < Val(CmbDP.Items(i).ToString) Then
                         ihigherPoint = CInt(Val(CmbDP.Items(i).ToString))
                         Exit For
                     End If
                 Next
+                If i = CmbDP.Items.Count AndAlso i > 0 Then
+                    ihigherPoint = CInt(Val(CmbDP.Items(i - 1).ToString))
+                End If
                 ' With a single item, the lower point is that item.
                 If CmbDP.Items.Count > 1 Then
-                    ilowerPoint = CInt(Val(CmbDP.Items(i - 1).ToString))
+                    ilowerPoint = CInt(Val(CmbDP.Items(Max(i - 1, 0)).ToString))
                 ElseIf CmbDP.Items.Count = 1 Then
                     ilowerPoint = CInt(Val(CmbDP.Items(0).ToString))
                 End If
