@@ -336,6 +336,7 @@ Partial Public Class frmValveActuatorSizing
                 width = newWidth
             End If
         Next
+        g.Dispose()
         senderComboBox.DropDownWidth = width
     End Sub
     ''' <summary>
@@ -387,8 +388,8 @@ Partial Public Class frmValveActuatorSizing
         Try
             cmb.Items.Clear()
             For Each dr As DataRow In dt.Rows
-                ' The duplicate test checks the raw value before the comma replacement below.
-                If Not cmb.Items.Contains(dr(0).ToString) Then
+                ' The duplicate test checks the value in the form it is stored in the list.
+                If Not cmb.Items.Contains(If(SizingVariables.strCurCulture = "de-DE" Or SizingVariables.strCurCulture = "it-IT", dr(0).ToString.Replace(",", "."), dr(0).ToString)) Then
                     ' Under de-DE and it-IT, commas become periods so the list uses one decimal
                     ' separator.
                     If SizingVariables.strCurCulture = "de-DE" Or SizingVariables.strCurCulture = "it-IT" Then
