@@ -70,7 +70,10 @@ Partial Public Class frmValveActuatorSizing
 
                 'Changes for ElsaTo on 22/01/2011
 
-                If cmbProductBrand.Text = "ElsaTo" Then
+                If dst.Tables(0).Rows.Count = 0 Then
+                    ClearValues(gbxValveTorque2, "V")
+                    Me.txtM.Text = ""
+                ElseIf cmbProductBrand.Text = "ElsaTo" Then
                     ' A factor stored as "0" means no scaling, and the base torque is used as it
                     ' is. The comparison is on the text, so "0.0" would count as a real factor of
                     ' zero.
