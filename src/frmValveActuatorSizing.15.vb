@@ -618,7 +618,7 @@ Exit_Line1:
         temp = Math.Max(temp, Val(ComaToString(txtD.Text)))
         temp = Math.Max(temp, Val(ComaToString(txtE.Text)))
         temp = Math.Max(temp, Val(ComaToString(txtF.Text)))
-        If Val(txtM.Text) > temp Then
+        If Val(ComaToString(txtM.Text)) > temp Then
             ' result ok
         Else
             If txtM.Text = "" Then
