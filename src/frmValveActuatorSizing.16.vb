@@ -371,9 +371,10 @@ Partial Public Class frmValveActuatorSizing
 
 
         Catch ex As Exception
-            ' Execution continues after the message, so the read-back below runs whether or not
-            ' the insert succeeded.
+            ' Execution stops after the message, so the read-back below runs only when the insert
+            ' succeeded.
             MessageBox.Show(ex.ToString())
+            Exit Sub
         End Try
 
 
@@ -531,7 +532,7 @@ Partial Public Class frmValveActuatorSizing
     Private Function ComaToString(ByVal objString As String) As String
         If System.Text.RegularExpressions.Regex.IsMatch(txtBreakIn.Text, "[0-9]") Then
             If objString <> String.Empty And objString <> "0" Then
-                Dim val As Decimal = Convert.ToDecimal(objString).ToString("########", CultureInfo.CurrentCulture)
+                Dim val As Decimal = Convert.ToDecimal(objString).ToString("0", CultureInfo.CurrentCulture)
                 objString = val.ToString()
             End If
         End If
