@@ -345,59 +345,58 @@ Partial Public Class frmValveActuatorSizing
         ' Clockwise spring-return shows pneumatic values in A to C and spring values in D to F.
         ' Counter-clockwise swaps the two groups.
         If rbtnClock.Checked = True And rbtnSR.Checked = True Then
-            ' Format with "#" turns a value that rounds to 0 into an empty string, and
-            ' Convert.ToDecimal rejects that. Control then jumps to Err_, and the boxes after this
-            ' one keep their old text.
-            txtA.Text = Format(PneuStart, "#")
+            ' Format with "0" rounds to a whole number and writes a value that rounds to 0 as
+            ' "0", which Convert.ToDecimal reads back.
+            txtA.Text = Format(PneuStart, "0")
             txtA.Text = Convert.ToDecimal(txtA.Text).ToString
-            txtB.Text = Format(PneuMin, "#")
+            txtB.Text = Format(PneuMin, "0")
             txtB.Text = Convert.ToDecimal(txtB.Text).ToString
-            txtC.Text = Format(PneuEnd, "#")
+            txtC.Text = Format(PneuEnd, "0")
             txtC.Text = Convert.ToDecimal(txtC.Text).ToString
-            txtD.Text = Format(SpringStart, "#")
+            txtD.Text = Format(SpringStart, "0")
             txtD.Text = Convert.ToDecimal(txtD.Text).ToString
-            txtE.Text = Format(SpringMin, "#")
+            txtE.Text = Format(SpringMin, "0")
             txtE.Text = Convert.ToDecimal(txtE.Text).ToString
-            txtF.Text = Format(SpringEnd, "#")
+            txtF.Text = Format(SpringEnd, "0")
             txtF.Text = Convert.ToDecimal(txtF.Text).ToString
         ElseIf rbtnCounterClock.Checked = True And rbtnSR.Checked = True Then
-            txtA.Text = Format(SpringStart, "#")
+            txtA.Text = Format(SpringStart, "0")
             txtA.Text = Convert.ToDecimal(txtA.Text).ToString
-            txtB.Text = Format(SpringMin, "#")
+            txtB.Text = Format(SpringMin, "0")
             txtB.Text = Convert.ToDecimal(txtB.Text).ToString
-            txtC.Text = Format(SpringEnd, "#")
+            txtC.Text = Format(SpringEnd, "0")
             txtC.Text = Convert.ToDecimal(txtC.Text).ToString
-            txtD.Text = Format(PneuStart, "#")
+            txtD.Text = Format(PneuStart, "0")
             txtD.Text = Convert.ToDecimal(txtD.Text).ToString
-            txtE.Text = Format(PneuMin, "#")
+            txtE.Text = Format(PneuMin, "0")
             txtE.Text = Convert.ToDecimal(txtE.Text).ToString
-            txtF.Text = Format(PneuEnd, "#")
+            txtF.Text = Format(PneuEnd, "0")
             txtF.Text = Convert.ToDecimal(txtF.Text).ToString
         ElseIf rbtnSingleCyl.Checked = True And rbtnDA.Checked = True Then
-            txtA.Text = Format(PneuStart, "#")
+            txtA.Text = Format(PneuStart, "0")
             txtA.Text = Convert.ToDecimal(txtA.Text).ToString
-            txtB.Text = Format(PneuMin, "#")
+            txtB.Text = Format(PneuMin, "0")
             txtB.Text = Convert.ToDecimal(txtB.Text).ToString
-            txtC.Text = Format(PneuEnd, "#")
+            txtC.Text = Format(PneuEnd, "0")
             txtC.Text = Convert.ToDecimal(txtC.Text).ToString
-            txtD.Text = Format(PneuStart2, "#")
+            txtD.Text = Format(PneuStart2, "0")
             txtD.Text = Convert.ToDecimal(txtD.Text).ToString
-            txtE.Text = Format(PneuMin2, "#")
+            txtE.Text = Format(PneuMin2, "0")
             txtE.Text = Convert.ToDecimal(txtE.Text).ToString
-            txtF.Text = Format(PneuEnd2, "#")
+            txtF.Text = Format(PneuEnd2, "0")
             txtF.Text = Convert.ToDecimal(txtF.Text).ToString
         ElseIf rbtnDualCyl.Checked = True And rbtnDA.Checked = True Then
-            txtA.Text = Format(PneuStart, "#")
+            txtA.Text = Format(PneuStart, "0")
             txtA.Text = Convert.ToDecimal(txtA.Text).ToString
-            txtB.Text = Format(PneuMin, "#")
+            txtB.Text = Format(PneuMin, "0")
             txtB.Text = Convert.ToDecimal(txtB.Text).ToString
-            txtC.Text = Format(PneuEnd, "#")
+            txtC.Text = Format(PneuEnd, "0")
             txtC.Text = Convert.ToDecimal(txtC.Text).ToString
-            txtD.Text = Format(PneuStart2, "#")
+            txtD.Text = Format(PneuStart2, "0")
             txtD.Text = Convert.ToDecimal(txtD.Text).ToString
-            txtE.Text = Format(PneuMin2, "#")
+            txtE.Text = Format(PneuMin2, "0")
             txtE.Text = Convert.ToDecimal(txtE.Text).ToString
-            txtF.Text = Format(PneuEnd2, "#")
+            txtF.Text = Format(PneuEnd2, "0")
             txtF.Text = Convert.ToDecimal(txtF.Text).ToString
         End If
 
