@@ -87,9 +87,8 @@ Partial Public Class frmValveActuatorSizing
         If SpringCan <> "SR0" Then
             'Get  FCS and FCL from Table actSpringData 
             FPM1 = FillData("select ActSize,SpringCan,LoadFi,LoadFc from ActSpringdata where ActModel = '" & Replace(CStr(ScotchYokeModel), "'", "''") & "' And SpringCan = '" & Replace(CStr(SpringCan), "'", "''") & "'", conValve)
-            ' Exactly one row is required. On zero or several rows only a message is shown;
-            ' FCSINNER and FCLINNER stay Nothing, so FCS and FCL become 0 and the MOP is computed
-            ' without spring force.
+            ' Exactly one row is required. On zero or several rows a message is shown and the
+            ' sub exits without assigning GlobalModule.MOP.
             Countrec1 = FPM1.Tables(0).Rows.Count
             If FPM1.Tables(0).Rows.Count = 1 Then
                 ' This ACTSIZE is overwritten by the pressure-module lookup below whenever that
@@ -104,6 +103,7 @@ Partial Public Class frmValveActuatorSizing
                 FCLINNER = Val(FPM1.Tables(0).Rows(Countrec1 - 1).Item(3).ToString)
             Else
                 MessageBox.Show("Number of Spring Module Record (but to be 1) = " & Countrec1)
+                Exit Sub
             End If
             FCS = FCSINNER
             FCL = FCLINNER
@@ -112,8 +112,8 @@ Partial Public Class frmValveActuatorSizing
         'Get Piston Diameter and Rod Diameter from Table : ActprModData
         FPM = FillData("select ActSize,Piston1Dia,RodDia,MomentArm from ActPrModData where ActModel= '" & Replace(CStr(ScotchYokeModel), "'", "''") & "' And PM = '" & Replace(CStr(PressureModule), "'", "''") & "'", conValve)
         ' Quotes are doubled in the model and module codes so they stay inside the SQL string
-        ' literals. Exactly one row is required; on any other count only a message is shown, and
-        ' the diameters and moment arm stay Nothing while the calculation goes on.
+        ' literals. Exactly one row is required; on any other count a message is shown and the sub
+        ' exits without assigning GlobalModule.MOP.
         countActSize = FPM.Tables(0).Rows.Count
         If FPM.Tables(0).Rows.Count = 1 Then
             ACTSIZE = FPM.Tables(0).Rows(countActSize - 1).Item(0).ToString
@@ -123,6 +123,7 @@ Partial Public Class frmValveActuatorSizing
             Rny = Val(FPM.Tables(0).Rows(countActSize - 1).Item(3).ToString)
         Else
             MessageBox.Show("Number of Pressure Module Record (but to be 1) = " & countActSize)
+            Exit Sub
         End If
 
         '## Please refer the details in Revised SizingMS 11 Feb 07, PART A  
