@@ -47,8 +47,8 @@ Partial Public Class frmValveActuatorSizing
             Dim DT = FillData("select ActSize,SpringCan,LoadFi,LoadFc from ActSpringdata where ActModel = '" & Replace(ScotchYokeModel & "", "'", "''") & "' And SpringCan = '" & Replace(SpringCan & "", "'", "''") & "'", conValve)
             nCount = DT.Tables(0).Rows.Count
 
-            ' Any count other than exactly one only shows a message. The spring values stay unset
-            ' and count as 0 in the arithmetic.
+            ' Any count other than exactly one shows a message and leaves the sub, with ReqPressure
+            ' unchanged.
             If DT.Tables(0).Rows.Count = 1 Then
                 ACTSIZE = DT.Tables(0).Rows(nCount - 1).Item(0).ToString
                 ' SpringCan is replaced by the stored value, and the later "SR0" tests compare
@@ -58,6 +58,7 @@ Partial Public Class frmValveActuatorSizing
                 SR_MinSPR = Val(DT.Tables(0).Rows(nCount - 1).Item(3).ToString)
             Else
                 MessageBox.Show("Number of Spring Module Record (but to be 1) = " & nCount)
+                Exit Sub
             End If
 
             ' LoadFi feeds ieff_Spr and LoadFc feeds Ieff. Swapping them reverses which stroke end
@@ -78,6 +79,7 @@ Partial Public Class frmValveActuatorSizing
             PM_MomentArm = Val(DT_2.Tables(0).Rows(nCount - 1).Item(3).ToString)
         Else
             MessageBox.Show("Number of Pressure Module Record (but to be 1) = " & nCount)
+            Exit Sub
         End If
 
         Dim Angle
