@@ -261,8 +261,12 @@ Partial Public Class frmValveActuatorSizing
             ' protected or shown, and no use is recorded.
             Select Case MsgBox("S54 Or S5x Part Nos are Not selected, Do you want Continue?", MsgBoxStyle.YesNoCancel, "S54 Sensor Or S5x Valve Moniter Status")
                 Case MsgBoxResult.Cancel
+                    xlBook.Close(SaveChanges:=False)
+                    xlApp.Quit()
                     Exit Sub
                 Case MsgBoxResult.No
+                    xlBook.Close(SaveChanges:=False)
+                    xlApp.Quit()
                     Exit Sub
             End Select
         End If
