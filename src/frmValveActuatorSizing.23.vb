@@ -173,8 +173,8 @@ Partial Public Class frmValveActuatorSizing
             ElseIf DPunit.Text.Trim() = "bar" Then
                 ' The volume tank always receives psi. A bar supply is multiplied by 14.5 and
                 ' rounded half away from zero; for example, 7 bar gives 101.5, which becomes 102.
-                ' The bar value must be a whole number, or Convert.ToInt32 raises an error.
-                frmVolumeTank.txtActSupply.Text = CStr(Decimal.Round(CDec(Convert.ToInt32(ComaToString(txtSupplyPressure.Text)) * 14.5), 0, MidpointRounding.AwayFromZero))
+                ' A fractional bar value is converted as well.
+                frmVolumeTank.txtActSupply.Text = CStr(Decimal.Round(CDec(Val(ComaToString(txtSupplyPressure.Text)) * 14.5), 0, MidpointRounding.AwayFromZero))
             End If
 
             frmConfigurator.clsPropertyInstance.Filter1 = cmbFilter1.Text.Trim
@@ -471,6 +471,7 @@ Err:        MessageBox.Show("Error : SelectAct_Click", "Error_Message")
 
         ' Draws a red bold period over the label; Lbl is not used.
         System.Windows.Forms.TextRenderer.DrawText(e.Graphics, ChrW(&H2E), newfont, loc, Color.Red, newFlags)
+        newfont.Dispose()
 
     End Sub
     Private Sub lblFormat_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles lblFormat.Paint
