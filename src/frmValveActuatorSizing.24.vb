@@ -46,7 +46,7 @@ Partial Public Class frmValveActuatorSizing
         If dsk.Tables.Count > 0 And dsk.Tables(0).Rows.Count > 0 Then
             If S54Size <> Nothing And S54Size <> "" Then
                 If S54Size.Trim <> "All Sizes" Then
-                    If dsk.Tables(0).Rows.Count > 1 Then
+                    If dsk.Tables(0).Rows.Count > 0 Then
                         For m As Integer = 0 To dsk.Tables(0).Rows.Count - 1
                             Dim arrSize() As String = dsk.Tables(0).Rows(m).Item("Sizes").ToString.Trim.Split("-")
                             If arrSize.Length > 1 Then
@@ -173,6 +173,7 @@ Partial Public Class frmValveActuatorSizing
         rbFixed.Checked = False
         rbAdjustabile.Checked = False
         rbHV.Checked = False
+        rbAssembly.Checked = False
         rbPNP.Checked = False
         rbDC.Checked = False
         rbIS.Checked = False
@@ -395,7 +396,8 @@ Partial Public Class frmValveActuatorSizing
     End Sub
 
     Private Sub cmbSFactor_Leave(sender As Object, e As EventArgs) Handles cmbSFactor.Leave
-        If TotalFactor > Convert.ToDouble(cmbSFactor.Text) Then
+        Dim sFactor As Double
+        If Double.TryParse(cmbSFactor.Text, sFactor) AndAlso TotalFactor > sFactor Then
             cmbSFactor.Text = TotalFactor.ToString()
             MessageBox.Show("New Torque Factor is not allow less Total Safty Factor.")
         End If
