@@ -357,6 +357,7 @@ Partial Public Class frmValveActuatorSizing
                 .Items.Add(dPress55)
                 .Items.Add(dPress65)
                 .Items.Add(dPress70)
+                .Items.Add(dPress75)
                 .Items.Add(dPress85)
                 .Items.Add(dPress90)
                 .Items.Add(dPress95)
