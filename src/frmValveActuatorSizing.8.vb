@@ -67,6 +67,7 @@ Partial Public Class frmValveActuatorSizing
             ' ShowDialog blocks until the factor form closes, so the factor controls become
             ' visible only afterwards.
             frm.ShowDialog()
+            frm.Dispose()
             ElsaToFactorControlsVisible(True)
         Else
             ElsaToFactorControlsVisible(False)
@@ -143,7 +144,7 @@ Partial Public Class frmValveActuatorSizing
             test = Convert.ToDouble(CmbDP.Text.Trim())
         Catch ex As Exception
             'Using en-US if above not working
-            test = Convert.ToDouble(CmbDP.Text.Trim()).ToString(System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
+            test = Convert.ToDouble(CmbDP.Text.Trim(), System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
         End Try
         Return test
     End Function
@@ -350,9 +351,9 @@ Partial Public Class frmValveActuatorSizing
             Dim sFactor, open1, running1, endOpen1, close1, runClose1, endClose1 As Decimal
 
             If cmbSFactor.Text.Trim <> String.Empty Then
-                ' Val reads only the leading number with '.' as the decimal point and ignores the
-                ' rest. Blank or non-numeric text gives 0, which makes every factored torque 0.
-                sFactor = Convert.ToDecimal(Val(cmbSFactor.Text.Trim))
+                ' A comma is read as the decimal point, then Val reads only the leading number and
+                ' ignores the rest. Blank or non-numeric text gives 0, which makes every factored torque 0.
+                sFactor = Convert.ToDecimal(Val(cmbSFactor.Text.Trim.Replace(",", ".")))
             Else
                 sFactor = 0
             End If
