@@ -374,14 +374,14 @@ Partial Public Class frmValveActuatorSizing
                         strTrqUnit2 = strRecset.Tables(0).Rows(0).Item(18).ToString
                         eStemDia = strRecset.Tables(0).Rows(0).Item(19).ToString
                         eStemInch = strRecset.Tables(0).Rows(0).Item("StemDia_MM").ToString
-                        ' Inch is selected on every load, even when the inch diameter is empty.
+                        ' Inch is selected unless only the metric diameter is present.
                         ' The Enabled flags below only disable a unit that has no value.
-                        ' frmConfigurator is kept in step, with 1 and 0 converting to True and
-                        ' False.
-                        rbStemInch.Checked = True
-                        rbStemMetric.Checked = False
-                        frmConfigurator.rbStemInch.Checked = 1
-                        frmConfigurator.rbStemMetric.Checked = 0
+                        ' frmConfigurator is kept in step.
+                        Dim blnStemInch As Boolean = (strRecset.Tables(0).Rows(0).Item(19).ToString <> String.Empty OrElse strRecset.Tables(0).Rows(0).Item("StemDia_MM").ToString = String.Empty)
+                        rbStemInch.Checked = blnStemInch
+                        rbStemMetric.Checked = Not blnStemInch
+                        frmConfigurator.rbStemInch.Checked = blnStemInch
+                        frmConfigurator.rbStemMetric.Checked = Not blnStemInch
                         If strRecset.Tables(0).Rows(0).Item(19).ToString <> String.Empty Then
                             rbStemInch.Enabled = True
                         Else
