@@ -28,9 +28,9 @@ Public Class frmVolumeTank
     Private Function ComaToString(ByVal objString As String) As String
         If (objString <> String.Empty) And (objString <> "0") Then
             Dim dDecimal As Decimal
-            ' The "########" format rounds to a whole number with no group separators. Example:
+            ' The "0" format rounds to a whole number with no group separators. Example:
             ' "1234.56" gives 1235. Empty and "0" are returned unchanged.
-            dDecimal = CDec(Convert.ToDecimal(objString).ToString("########", System.Globalization.CultureInfo.CurrentCulture))
+            dDecimal = CDec(Convert.ToDecimal(objString).ToString("0", System.Globalization.CultureInfo.CurrentCulture))
             objString = dDecimal.ToString
         End If
         Return objString
