@@ -1,7 +1,7 @@
 -- UserData.mdb: schema and seed rows of the saved-sizings database (SQLite).
 -- The Jet stand-in (stubs/OleDb.vb) runs this whole script when Database/UserData.mdb is missing.
 
--- One row per saved sizing (frmValveActuatorSizing.16.vb:212 inserts the 42 text columns as quoted
+-- One row per saved sizing (frmValveActuatorSizing.UserDataAndConfigurator.vb:212 inserts the 42 text columns as quoted
 -- strings, '' included). The newest row is max(ActSizeID) (16.vb:385). createdDate is never written:
 -- it defaults to now and frmUserData.vb:36 orders by it (read back as a DateTime).
 CREATE TABLE UserData (
@@ -52,7 +52,7 @@ CREATE TABLE UserData (
 );
 
 -- The S98 part of a saved sizing: one row per UserDataID (= UserData.ActSizeID, compared unquoted;
--- update-or-insert in frmConfigurator.3.vb:435-508 and frmValveActuatorSizing.16.vb:420-448).
+-- update-or-insert in frmConfigurator.OptionSelectionAndModelCode.vb:435-508 and frmValveActuatorSizing.UserDataAndConfigurator.vb:420-448).
 -- frmUserData.vb:26 joins it to UserData leaving UserData's columns unqualified, so no column
 -- name here may repeat one of UserData's.
 CREATE TABLE UserDataPart (

@@ -38,7 +38,7 @@ CREATE TABLE ProductBrands (
     displayFlag  TEXT COLLATE NOCASE
 );
 
--- VType must not be NULL (frmValveActuatorSizing.13.vb:207,218,232 assign it to a String).
+-- VType must not be NULL (frmValveActuatorSizing.ValveSizeSelection.vb:207,218,232 assign it to a String).
 CREATE TABLE ValveTableNames (
     tid          INTEGER PRIMARY KEY,
     brand        TEXT COLLATE NOCASE,
@@ -106,7 +106,7 @@ CREATE TABLE ValveTorques (
     [6170 psig] DOUBLE
 );
 
--- Column order mirrors the SELECT of frmValveActuatorSizing.8.vb:249 / .9.vb:342, which reads
+-- Column order mirrors the SELECT of frmValveActuatorSizing.ElsaToFactorsAndStemDia.vb:249 / frmValveActuatorSizing.ValveTorqueLookup.vb:342, which reads
 -- by position (StemDia = 19, Stem_AF_KEY..ValveMtgFlg = 20..23); size_mm and SortOrder come last.
 CREATE TABLE ValveMASTdata (
     Model       TEXT COLLATE NOCASE,
@@ -139,7 +139,7 @@ CREATE TABLE ValveMASTdata (
 );
 
 -- Factors are read as Rows(0)(0..4) of BREAK_CLOSE,RUN,END_OPEN,BREAK_OPEN,SEATING and tested
--- with ToString <> "0" (frmValveActuatorSizing.12.vb:68-211): store a zero factor as 0.
+-- with ToString <> "0" (frmValveActuatorSizing.LoadAndSelectionHandlers.vb:68-211): store a zero factor as 0.
 CREATE TABLE TorqueFactors (
     APPTYPE     TEXT COLLATE NOCASE,
     VTYPE       TEXT COLLATE NOCASE,
@@ -151,7 +151,7 @@ CREATE TABLE TorqueFactors (
     DisplayFlag TEXT COLLATE NOCASE
 );
 
--- Result is discarded (frmValveActuatorSizing.10.vb:78,80); the table only has to exist.
+-- Result is discarded (frmValveActuatorSizing.S98LabelsAndSupplyList.vb:78,80); the table only has to exist.
 CREATE TABLE ActuatorModels (
     amid          INTEGER PRIMARY KEY,
     ActuatorModel TEXT COLLATE NOCASE
@@ -167,7 +167,7 @@ CREATE TABLE tb_projects (
     projectname TEXT COLLATE NOCASE
 );
 
--- User-defined valve torques: frmValveActuatorSizing.7.vb:379, .12.vb:501,506, .13.vb:66,492; frmUserDefined.vb:67.
+-- User-defined valve torques: frmValveActuatorSizing.DropListsAndS92Model.vb:379, frmValveActuatorSizing.LoadAndSelectionHandlers.vb:501,506, frmValveActuatorSizing.ValveSizeSelection.vb:66,492; frmUserDefined.vb:67.
 CREATE TABLE tb_valvetorque (
     vtid            INTEGER PRIMARY KEY AUTOINCREMENT,
     manufacturer    TEXT COLLATE NOCASE,
@@ -221,7 +221,7 @@ CREATE TABLE elsatofactors (
 
 -- ===================================================================== actuators
 
--- S92/S93 rack and pinion torques (lb-in). No ORDER BY in frmValveActuatorSizing.5.vb:152-223:
+-- S92/S93 rack and pinion torques (lb-in). No ORDER BY in frmValveActuatorSizing.S92ActuatorSearch.vb:152-223:
 -- insertion order is selection order. SPR_* are compared unquoted (>= n).
 CREATE TABLE S92_93ActTorque (
     ActSeries            TEXT COLLATE NOCASE,
@@ -246,7 +246,7 @@ CREATE TABLE S92_93ActTorque (
 
 -- S98 pressure modules. PM is text ('07'; sized with Val(PM), configurator orders by PM as text).
 -- ActModel = 'S981'..'S989' (sizing); T_Nm = first 6 chars of the Torque Module option (configurator).
--- Piston1Dia is read back as a number and matched as text to the 'Cylinder Size' OptText1 (frmConfigurator.3.vb:256): OptText1 '6', not '6.0'.
+-- Piston1Dia is read back as a number and matched as text to the 'Cylinder Size' OptText1 (frmConfigurator.OptionSelectionAndModelCode.vb:256): OptText1 '6', not '6.0'.
 CREATE TABLE ActPrModData (
     ActModel     TEXT COLLATE NOCASE,
     T_Nm         TEXT COLLATE NOCASE,
@@ -286,7 +286,7 @@ CREATE TABLE DropdownOptions (
     SortOrder    INTEGER
 );
 
--- One '1'/'0' column per ActSpringdata.SpringSize value: frmConfigurator.3.vb:56 uses the
+-- One '1'/'0' column per ActSpringdata.SpringSize value: frmConfigurator.OptionSelectionAndModelCode.vb:56 uses the
 -- selected spring size as a column name ([S3] = '1'). A seed with other spring sizes must add
 -- those columns (ALTER TABLE ActOverRides ADD COLUMN [..] TEXT COLLATE NOCASE).
 CREATE TABLE ActOverRides (
@@ -337,7 +337,7 @@ CREATE TABLE ActMountingKitNew (
     Kit_Part    TEXT COLLATE NOCASE
 );
 
--- Only read by the uncalled GetMountingKit (frmConfigurator.4.vb:463,496,507).
+-- Only read by the uncalled GetMountingKit (frmConfigurator.YokeBoreAndMountingKit.vb:463,496,507).
 CREATE TABLE ActMountingBase (
     ActModel TEXT COLLATE NOCASE,
     ISObase1 TEXT COLLATE NOCASE,
@@ -351,7 +351,7 @@ CREATE TABLE DirectMountingKit (
     [Actuator]     TEXT COLLATE NOCASE
 );
 
--- Read with select * by column name (frmConfigurator.7.vb:23). Atcuator [sic].
+-- Read with select * by column name (frmConfigurator.KitSheetRows.vb:23). Atcuator [sic].
 CREATE TABLE Seal_Kit_Details (
     Model                          TEXT COLLATE NOCASE,
     Atcuator                       TEXT COLLATE NOCASE,
@@ -367,7 +367,7 @@ CREATE TABLE Seal_Kit_Details (
     Hydraulic_Override_DA          TEXT COLLATE NOCASE
 );
 
--- Read with select * by column name (frmConfigurator.7.vb:76,177).
+-- Read with select * by column name (frmConfigurator.KitSheetRows.vb:76,177).
 CREATE TABLE SR_Override_Kit (
     Model                          TEXT COLLATE NOCASE,
     Actuator                       TEXT COLLATE NOCASE,
