@@ -260,7 +260,7 @@ Partial Public Class frmValveActuatorSizing
                 If sSF1 = "128" Then rb128.Checked = True
                 If sSF1 = "160" Then rb160.Checked = True
                 If sSF1 = "210" Then rb210.Checked = True
-                If sSF1 = "225" Then rb255.Checked = True
+                If sSF1 = "255" Then rb255.Checked = True
             End If
 
             ' Leaves before the Err label so a normal run never shows the error message.
@@ -342,7 +342,7 @@ Err:        MessageBox.Show("Error : SelectAct_Click", "Error_Message")
                 If sSF1 = "128" Then rb128.Checked = True
                 If sSF1 = "160" Then rb160.Checked = True
                 If sSF1 = "210" Then rb210.Checked = True
-                If sSF1 = "225" Then rb255.Checked = True
+                If sSF1 = "255" Then rb255.Checked = True
             End If
 
 
