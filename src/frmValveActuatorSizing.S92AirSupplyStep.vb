@@ -33,7 +33,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "Procedures"
 
-#Region "Sør"
+#Region "S92"
 
     ''' <summary>
     ''' Rounds the chosen air supply up to the next supply step, finds the step below it, and passes
@@ -170,7 +170,7 @@ Partial Public Class frmValveActuatorSizing
 
     End Sub
 
-#End Region '/Sør
+#End Region '/S92
 
 
 #End Region '/Procedures
