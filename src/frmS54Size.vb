@@ -593,10 +593,7 @@ Public Class frmS54Size
         End If
     End Sub
 
-    ''' <summary>
-    ''' This handles rb255 despite its name.
-    ''' </summary>
-    Private Sub rb225_CheckedChanged(sender As Object, e As System.EventArgs) Handles rb255.CheckedChanged
+    Private Sub rb255_CheckedChanged(sender As Object, e As System.EventArgs) Handles rb255.CheckedChanged
         If rb255.Checked = True Then
             S54Size = rb255.Text
             Clear()

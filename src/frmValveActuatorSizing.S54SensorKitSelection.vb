@@ -273,7 +273,7 @@ Partial Public Class frmValveActuatorSizing
         If rb210.Checked = True Then S54Size = rb210.Text : Clear()
     End Sub
 
-    Private Sub rb225_CheckedChanged(sender As Object, e As EventArgs) Handles rb255.CheckedChanged
+    Private Sub rb255_CheckedChanged(sender As Object, e As EventArgs) Handles rb255.CheckedChanged
         If rb255.Checked = True Then S54Size = rb255.Text : Clear()
 
     End Sub

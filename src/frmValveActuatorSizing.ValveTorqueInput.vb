@@ -19,7 +19,7 @@ Partial Public Class frmValveActuatorSizing
     ''' not a listed pressure is blanked. Blanking CmbDP here raises this event once more, and that
     ''' second pass sets the same empty text.
     ''' </summary>
-    Private Sub cmbPressure_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.TextChanged
+    Private Sub CmbDP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.TextChanged
         Dim varCheck As String
         varCheck = "NO"
         If varCheck = "NO" Then
@@ -29,7 +29,7 @@ Partial Public Class frmValveActuatorSizing
             If Not CmbDP.Items.Contains(CmbDP.Text) Then CmbDP.Text = ""
         End If
     End Sub
-    Private Sub cmbPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.SelectedIndexChanged
+    Private Sub CmbDP_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDP.SelectedIndexChanged
 
         ' The valve torque is looked up only when a size is chosen and the user is not typing
         ' torques directly.
@@ -383,7 +383,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "Run-1"
 
-    Private Sub txtRun1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRun1.TextChanged
+    Private Sub txtRun1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRun1.TextChanged
         ' A whitespace-only entry is normalised to empty. The assignment re-raises this handler
         ' once with empty text.
         If String.IsNullOrWhiteSpace(txtRun1.Text) Then
@@ -403,7 +403,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "End of Travel"
 
-    Private Sub txtEnd_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEnd.TextChanged
+    Private Sub txtEnd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEnd.TextChanged
         ' Same rules as Run-1: whitespace becomes empty, and any non-digit clears the box.
         If String.IsNullOrWhiteSpace(txtEnd.Text) Then
             txtEnd.Text = ""
@@ -422,7 +422,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "Break-out"
 
-    Private Sub txtBreakOut_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBreakOut.TextChanged
+    Private Sub txtBreakOut_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBreakOut.TextChanged
         ' Same rules as Run-1: whitespace becomes empty, and any non-digit clears the box.
         If String.IsNullOrWhiteSpace(txtBreakOut.Text) Then
             txtBreakOut.Text = ""
@@ -441,7 +441,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "Run-2"
 
-    Private Sub txtRun2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRun2.TextChanged
+    Private Sub txtRun2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRun2.TextChanged
         ' Same rules as Run-1: whitespace becomes empty, and any non-digit clears the box.
         If String.IsNullOrWhiteSpace(txtRun2.Text) Then
             txtRun2.Text = ""
@@ -460,7 +460,7 @@ Partial Public Class frmValveActuatorSizing
 
 #Region "Seating"
 
-    Private Sub txtSeating_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeating.TextChanged
+    Private Sub txtSeating_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeating.TextChanged
         ' Same rules as Run-1: whitespace becomes empty, and any non-digit clears the box.
         If String.IsNullOrWhiteSpace(txtSeating.Text) Then
             txtSeating.Text = ""
