@@ -19,7 +19,7 @@ Module GlobalModule
     Public eYokeType As String = ""
     Public eActMtgFlg As String = ""
     Public eStemDia As String = ""
-    Public eStemInch As String = ""
+    Public eStemDiaMM As String = ""
     Public eStem_AF_KEY As String = ""
     Public eStem_Proj As String = ""
     Public eStemType As String = ""

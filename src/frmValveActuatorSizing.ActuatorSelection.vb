@@ -432,8 +432,8 @@ Err:        MessageBox.Show("Error : SelectAct_Click", "Error_Message")
             ''---- ASSIGNING PROPERTY FROM ACTUATOR METHOD --------------------------------
             GetS92ValveCode()
             GetStemDia()
-            txtStemDia.Text = eStemInch
-            frmConfigurator.TxtStemdia.Text = eStemInch
+            txtStemDia.Text = eStemDiaMM
+            frmConfigurator.TxtStemdia.Text = eStemDiaMM
             frmConfigurator.rbStemMetric.Checked = True
             frmConfigurator.rbStemInch.Checked = False
         Else

@@ -261,7 +261,7 @@ Partial Public Class frmValveActuatorSizing
 
                     eStemDia = dsvalve.Tables(0).Rows(0).Item("StemDia").ToString()
 
-                    eStemInch = dsvalve.Tables(0).Rows(0).Item("StemDia_MM").ToString()
+                    eStemDiaMM = dsvalve.Tables(0).Rows(0).Item("StemDia_MM").ToString()
 
                     If rbStemInch.Checked = True Then
                         ' Index 19 is StemDia by its position in the SELECT list (Model is 0, the

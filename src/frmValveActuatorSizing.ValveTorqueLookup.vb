@@ -373,7 +373,7 @@ Partial Public Class frmValveActuatorSizing
 
                         strTrqUnit2 = strRecset.Tables(0).Rows(0).Item(18).ToString
                         eStemDia = strRecset.Tables(0).Rows(0).Item(19).ToString
-                        eStemInch = strRecset.Tables(0).Rows(0).Item("StemDia_MM").ToString
+                        eStemDiaMM = strRecset.Tables(0).Rows(0).Item("StemDia_MM").ToString
                         ' Inch is selected unless only the metric diameter is present.
                         ' The Enabled flags below only disable a unit that has no value.
                         ' frmConfigurator is kept in step.
