@@ -155,9 +155,6 @@ Public Class frmElsaToFactors
 
     Public Sub btSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSubmit.Click
 
-        Dim strQuery As String
-        Dim dsData As DataSet
-
         If cmbApplication.SelectedIndex <> 0 Then
             ApplicationFactor = Convert.ToDecimal(cmbApplication.SelectedValue.ToString)
         Else
@@ -172,42 +169,13 @@ Public Class frmElsaToFactors
         End If
 
 
+        ' The list holds "None" and the MCU rows of this valve, so any other entry is a row.
         If cmbMCU.Text.Trim <> "None" Then
-
-            strQuery = "select  media," _
-                    & " factor" _
-                    & " from elsatofactors" _
-                    & " where factor_type = 'MCU' "
-
-            If strUnit = "inch" Then
-
-                strQuery = strQuery + " and ValveSize_inch ='" + strSize.Trim.Replace("'", "''") + "'"
-
+            If strTrqUnit = "Nm" Then
+                MCUFactor = Math.Round(Convert.ToDecimal(cmbMCU.SelectedValue.ToString) * 0.1129848, 2)
             Else
-
-                strQuery = strQuery + " and ValveSize_mm ='" + strSize.Trim.Replace("'", "''") + "'"
-
+                MCUFactor = Convert.ToDecimal(cmbMCU.SelectedValue.ToString)
             End If
-
-            strQuery = strQuery + " and valvemodel = '" + strModel.Trim.Replace("'", "''") + "'"
-            strQuery = strQuery + " Order by SortOrder"
-
-
-            dsData = FillData(strQuery, conValve)
-
-            If dsData.Tables(0).Rows.Count > 0 Then
-
-                If strTrqUnit = "Nm" Then
-                    MCUFactor = Math.Round(Convert.ToDecimal(cmbMCU.SelectedValue.ToString) * 0.1129848, 2)
-                Else
-                    MCUFactor = Convert.ToDecimal(cmbMCU.SelectedValue.ToString)
-                End If
-
-
-            Else
-                MCUFactor = 0
-            End If
-
         Else
             MCUFactor = 0
         End If
