@@ -89,8 +89,7 @@ Public Class frmVolumeTank
             dTankSize = (dReqVolume / 231)
         End If
 
-        ' A zero or negative size, from line pressure at or below sizing pressure, leaves the
-        ' field as validation set it.
+        ' Only a positive size is written.
         If dTankSize > 0 Then
             If SPressUnit = "bar" Then
                 ' 3.7854 litres per US gallon. Bar results keep two decimals, psi results are
@@ -107,7 +106,7 @@ Public Class frmVolumeTank
 
         ' A set UnitType means the volume and sizing pressure come from the configurator, so both
         ' boxes are locked.
-        If frmConfigurator.clsPropertyInstance.UnitType <> Nothing And frmConfigurator.clsPropertyInstance.UnitType.Trim <> String.Empty Then
+        If frmConfigurator.clsPropertyInstance.UnitType <> Nothing AndAlso frmConfigurator.clsPropertyInstance.UnitType.Trim <> String.Empty Then
             txt_ActVolume.Enabled = False
             txt_ActVolume.ReadOnly = True
             txtActSupply.Enabled = False
@@ -234,9 +233,8 @@ Public Class frmVolumeTank
     End Sub
 
     ''' <summary>
-    ''' Returns 1 when any input is blank or not above zero. The pressure-order check only shows a
-    ''' message and resets the result. It does not change the return code, so the calculation still
-    ''' runs.
+    ''' Returns 1 when any input is blank or not above zero, or when line pressure is not above the
+    ''' actuator sizing pressure; each shows a message and resets the result.
     ''' </summary>
     Private Function isValidate() As Integer
         Dim errCode As Integer = 0
@@ -265,9 +263,10 @@ Public Class frmVolumeTank
                 pActSupply = 0
             End If
 
-            If pActSupply > pSupplyPress Then
+            If pActSupply >= pSupplyPress Then
                 MessageBox.Show("Line Pressure should be greater than Actuator Sizing Pressure.")
                 txtMinTankSize.Text = 0
+                errCode = 1
             End If
 
         Else

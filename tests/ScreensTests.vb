@@ -185,6 +185,9 @@ Public Class ScreensTests
         vt.txtNoofStrokes.Text = "3"
         Assert.Empty(Click(vt.btCalculate))
         Assert.Equal("9", vt.txtMinTankSize.Text)
+        vt.txtActSupply.Text = "100"
+        Assert.Equal({"Line Pressure should be greater than Actuator Sizing Pressure."}, Click(vt.btCalculate))
+        Assert.Equal("0", vt.txtMinTankSize.Text)
         vt.txtNoofStrokes.Text = ""
         Assert.Equal({"Please enter a value greater than zero."}, Click(vt.btCalculate))
         Assert.Equal("0", vt.txtMinTankSize.Text)
