@@ -138,9 +138,9 @@ Public Class frmMDIAutoSize
 
     Private Sub tsmiFSTSizing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FailSafeTankSizingToolStripMenuItem.Click
         HighLightButton("Volume Tank Sizing")
-        frmConfigurator.MdiParent = Me
-        frmValveActuatorSizing.Hide()
-        frmUserData.Hide()
+        frmVolumeTank.MdiParent = Me
+        frmValveActuatorSizing.Instance.Hide()
+        frmUserData.Instance.Hide()
         frmConfigurator.Hide()
         frmVolumeTank.Show()
     End Sub
@@ -239,9 +239,9 @@ Public Class frmMDIAutoSize
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         HighLightButton("Volume Tank Sizing")
-        frmConfigurator.MdiParent = Me
-        frmValveActuatorSizing.Hide()
-        frmUserData.Hide()
+        frmVolumeTank.MdiParent = Me
+        frmValveActuatorSizing.Instance.Hide()
+        frmUserData.Instance.Hide()
         frmConfigurator.Hide()
         frmVolumeTank.Show()
     End Sub

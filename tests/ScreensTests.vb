@@ -109,6 +109,7 @@ Public Class ScreensTests
             ActuatorSizing.My.MyProject.Forms.frmVolumeTank.Close()
             Assert.Empty(Click(item))
             Assert.True(ActuatorSizing.My.MyProject.Forms.frmVolumeTank.Visible)
+            Assert.Same(mdi, ActuatorSizing.My.MyProject.Forms.frmVolumeTank.MdiParent)
         Next
         ActuatorSizing.My.MyProject.Forms.frmVolumeTank.Close()
         Assert.Equal({"Speed Of Operation - Program is under development"}, Click(mdi.ToolStripMenuItem5))
