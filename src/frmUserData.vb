@@ -71,6 +71,14 @@ Public Class frmUserData
             End If
 
             ShowForm(frmValveActuatorSizing)
+            With frmValveActuatorSizing.Instance
+                .cmbProductBrand.SelectedItem = ProductBrand
+                .cmbValveModel.SelectedItem = ValveSeries
+                .cmbFilter1.SelectedItem = Filter1
+                .cmbFilter2.SelectedItem = Filter2
+                .cmbVSize.SelectedItem = ValveSize
+                .CmbDP.SelectedItem = DifferentialPressure
+            End With
             ' Hide rather than Close keeps the cached instance usable for the next open.
             Me.Hide()
         End If

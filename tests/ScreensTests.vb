@@ -168,9 +168,14 @@ Public Class ScreensTests
         Assert.Equal(CInt(saved), dates.Count)
         Assert.True(dates.Count >= 2)
         Assert.Equal(dates.OrderByDescending(Function(d) d), dates)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ud.dgvUserData, {New DataGridViewCellEventArgs(1, 1)})
+        Dim fields = {"ProdBrand", "ValveSeries", "Filter1", "Filter2", "ValveSize", "DifferentialPressure"}
+        Dim seed2 = ud.dgvUserData.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ActSizeID").Value.ToString() = "2")
+        Dim clicked = fields.Select(Function(c) seed2.Cells(c).Value.ToString()).ToList()
+        Assert.Empty(Run(Sub() GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ud.dgvUserData, {New DataGridViewCellEventArgs(1, seed2.Index)})))
         Assert.False(ud.Visible)
         Assert.Same(frmValveActuatorSizing.Instance, mdi.ActiveMdiChild)
+        Dim s = frmValveActuatorSizing.Instance
+        Assert.Equal(clicked, {s.cmbProductBrand.Text, s.cmbValveModel.Text, s.cmbFilter1.Text, s.cmbFilter2.Text, s.cmbVSize.Text, s.CmbDP.Text})
         ud.Close()
         Dim again = Fresh(Of frmUserData)(mdi.tsbUserData)
         Assert.NotSame(ud, again)

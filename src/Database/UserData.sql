@@ -81,7 +81,7 @@ CREATE TABLE UserDataPart (
 
 -- == seed ==
 -- Two saved S92/93 sizings for the User Data list (frmUserData), the older first.
-INSERT INTO UserData (ActSizeID, createdDate, UserDefine, ValveType, ProductBrand, ValveSeries, Filter1, Filter2, ValveSize, DifferentialPressure, UnitMeasurement, ReqSF, SupplyPressure, ActuatorType, FailSafeCondition, ActuatorModel, SeriesType, ActuatorSize) VALUES (1, '2024-01-10 09:00:00', 'No', 'Ball', 'Acme', 'AB', 'PTFE', 'Carbon Steel', '2', '100', 'psi', '1.00', '80', 'Spring Return', 'FCW', 'S92', 'S92/93', '63');
+INSERT INTO UserData (ActSizeID, createdDate, UserDefine, ValveType, ProductBrand, ValveSeries, Filter1, Filter2, ValveSize, DifferentialPressure, UnitMeasurement, ReqSF, SupplyPressure, ActuatorType, FailSafeCondition, ActuatorModel, SeriesType, ActuatorSize) VALUES (1, '2024-01-10 09:00:00', 'No', 'Ball', 'Acme', 'BV100', '', '', '4', '150', 'psi', '1.00', '80', 'Spring Return', 'FCW', 'S92', 'S92/93', '63');
 INSERT INTO UserDataPart (UserDataID, ActSize) VALUES (1, '63');
-INSERT INTO UserData (ActSizeID, createdDate, UserDefine, ValveType, ProductBrand, ValveSeries, Filter1, Filter2, ValveSize, DifferentialPressure, UnitMeasurement, ReqSF, SupplyPressure, ActuatorType, FailSafeCondition, ActuatorModel, SeriesType, ActuatorSize) VALUES (2, '2024-02-20 09:00:00', 'No', 'Ball', 'Acme', 'AB', 'PTFE', 'Carbon Steel', '3', '150', 'psi', '1.00', '80', 'Spring Return', 'FCW', 'S92', 'S92/93', '83');
+INSERT INTO UserData (ActSizeID, createdDate, UserDefine, ValveType, ProductBrand, ValveSeries, Filter1, Filter2, ValveSize, DifferentialPressure, UnitMeasurement, ReqSF, SupplyPressure, ActuatorType, FailSafeCondition, ActuatorModel, SeriesType, ActuatorSize) VALUES (2, '2024-02-20 09:00:00', 'No', 'Butterfly', 'Acme', 'BV200', 'CF8M', 'PTFE', '6', '285', 'psi', '1.00', '80', 'Spring Return', 'FCW', 'S92', 'S92/93', '83');
 INSERT INTO UserDataPart (UserDataID, ActSize) VALUES (2, '83');
