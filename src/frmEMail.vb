@@ -47,8 +47,8 @@ Public Class frmEMail
             Dim mysmtpHost As String = "smtp.office365.com"
             Dim mysmtpPort As Integer = 587
             Using myMailClient As New SmtpClient(mysmtpHost, mysmtpPort)
-            Dim mysmtpEmail As String = "sizing.mailer@company.example"
-            Dim mysmtpPassword As String = "<SMTP_PASSWORD>"
+            Dim mysmtpEmail As String = My.Settings.SmtpEmail
+            Dim mysmtpPassword As String = My.Settings.SmtpPassword
             Dim smtpCredential As New NetworkCredential(mysmtpEmail, mysmtpPassword)
 
             myMailClient.DeliveryMethod = SmtpDeliveryMethod.Network
@@ -60,7 +60,9 @@ Public Class frmEMail
 
             Using objEMailMsg As New MailMessage()
             objEMailMsg.From = New MailAddress("sizing.requests@company.example")
-            objEMailMsg.To.Add(txtFrom.Text.ToString)
+            objEMailMsg.To.Add("sizing.requests@company.example")
+            objEMailMsg.ReplyToList.Add(txtFrom.Text.ToString)
+            If txtCC.Text.Trim <> String.Empty Then objEMailMsg.CC.Add(txtCC.Text.ToString)
             objEMailMsg.Subject = txtSubject.Text.ToString
 
             Dim emailMsg As String = txtmessage.Text & System.Environment.NewLine
